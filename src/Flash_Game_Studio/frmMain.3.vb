@@ -1,0 +1,233 @@
+Imports System.IO
+Imports System.Security.AccessControl
+Imports SevenZip
+Imports System.Threading
+Imports System.ComponentModel
+Imports SettingsLib.Settings
+Imports Flash_Game_Studio.Custom
+Imports Microsoft.Win32
+Imports System.Security.Cryptography
+Namespace Flash_Game_Studio
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "Paint"
+    Private Sub tpNews_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles tpNews.Paint
+        Using g As Graphics = e.Graphics
+            ' The three boxes stack with no gap: 80+45 = 125 and 125+160 = 285, ending at 512.
+            g.DrawRectangle(Pens.Black, New Rectangle(12, 80, 670, 45))
+            g.DrawRectangle(Pens.Black, New Rectangle(12, 125, 670, 160))
+            g.DrawRectangle(Pens.Black, New Rectangle(12, 285, 670, 227))
+            ' This divider spans only the first two boxes (80 to 284).
+            g.DrawLine(Pens.Black, 320, 80, 320, 284)
+            g.DrawLine(Pens.Black, 12, 360, 682, 360)
+        End Using
+
+    End Sub
+
+    Private Sub tpFav_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles tpFav.Paint
+        Using g As Graphics = e.Graphics
+            'Big Rectangle
+            g.DrawRectangle(Pens.Black, New Rectangle(43, 85, 600, 400))
+            'Columns
+            g.DrawLine(Pens.Black, 143, 85, 143, 484)
+            ' Columns are 100 px apart across the 600 px box, giving six cells; the line at 643
+            ' lies on the box's right edge.
+            g.DrawLine(Pens.Black, 243, 85, 243, 484)
+            g.DrawLine(Pens.Black, 343, 85, 343, 484)
+            g.DrawLine(Pens.Black, 443, 85, 443, 484)
+            g.DrawLine(Pens.Black, 543, 85, 543, 484)
+            g.DrawLine(Pens.Black, 643, 85, 643, 484)
+            'Rows
+            g.DrawLine(Pens.Black, 43, 112, 643, 112)
+            ' Row lines are not drawn in y order; the order does not affect the result.
+            g.DrawLine(Pens.Black, 43, 221, 643, 221)
+            g.DrawLine(Pens.Black, 43, 357, 643, 357)
+            g.DrawLine(Pens.Black, 43, 247, 643, 247)
+            g.DrawLine(Pens.Black, 43, 383, 643, 383)
+        End Using
+    End Sub
+#End Region
+#Region "Drag N Drop"
+    ''' <summary>
+    ''' Only a single dropped file is played. EndsWith is case-sensitive, so a name ending in ".SWF"
+    ''' is ignored.
+    ''' </summary>
+    Private Sub frmMain_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop, TabControl1.DragDrop
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            Dim DroppedFiles() As String = CType(e.Data.GetData(DataFormats.FileDrop), String())
+
+            If DroppedFiles.Length = 1 Then
+                If DroppedFiles(0).EndsWith(".swf") Then
+                    Dim droppedFlash As New Flash
+                    droppedFlash.Name = Path.GetFileNameWithoutExtension(DroppedFiles(0))
+                    droppedFlash.SWF = DroppedFiles(0)
+                    ' A dropped file carries no stored size, so a fixed 500x400 window is used.
+                    droppedFlash.Width = 500
+                    droppedFlash.Height = 400
+                    GlobalInfo.Play(droppedFlash)
+                    ' The game is not in the library yet, so screenshots are hidden and the
+                    ' add-to-library entries are shown.
+                    My.Forms.frmGame.ViewScreenshotsToolStripMenuItem.Visible = False
+                    My.Forms.frmGame.AddToFGSToolStripMenuItem.Visible = True
+                    My.Forms.frmGame.AddToFgsSeperator.Visible = True
+                End If
+
+            End If
+        End If
+    End Sub
+
+    Private Sub frmMain_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter, TabControl1.DragEnter
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            ' Any file drop is accepted here; the single-.swf filter is applied only in DragDrop.
+            e.Effect = DragDropEffects.Link
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+#End Region
+#Region "Menu Click Events"
+    Private Sub TechSupportToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TechSupportToolStripMenuItem1.Click
+        Process.Start("http://www.vendor.example/forum/")
+    End Sub
+
+    Private Sub DorraNixToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DorraNixToolStripMenuItem.Click
+        Process.Start("http://www.gamesite.example")
+    End Sub
+    Private Sub RenlalinSoftwareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenlalinSoftwareToolStripMenuItem.Click
+        Process.Start("http://vendor.example")
+    End Sub
+
+#End Region
+#Region "Load"
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Runs first so the elevation check happens before any settings or game files are touched.
+        VerifyPrivileges()
+        SetupSplash()
+        VerifyFiles()
+        LoadGameList()
+        LoadFavorites()
+
+        'Here all we do is download the announcement.
+        DownloadAnnouncement()
+
+        ' Must run before SetupStore: it sets the web tab by index 3, and the store tab appended
+        ' later must not shift it.
+        SetMiscSettings()
+        CheckCommandLine()
+        SetupStore()
+        DisplayTip()
+        loadAd = True
+    End Sub
+
+    ''' <summary>
+    ''' No Initialize call here, so "DisplayTips" is read from whichever settings file was
+    ''' initialized last, which is Settings.ini from SetupStore during Load.
+    ''' </summary>
+    Private Sub DisplayTip()
+        If Read("DisplayTips") <> "True" Then Exit Sub
+        Dim num As New Random
+        ' Random.Next's upper bound is exclusive, so tip is 1 to 7 and each tip has a one-in-seven
+        ' chance; 7 falls to Case Else.
+        Dim tip As Integer = num.Next(1, 8)
+        Select Case tip
+            Case 1
+                nIcon.BalloonTipText = "You can turn these tips off in the options menu."
+            Case 2
+                nIcon.BalloonTipText = "While playing a game, you can quickly hide Flash Game Studio by pressing Shift+P."
+            Case 3
+                nIcon.BalloonTipText = "Pressing Ctrl+S while playing a game will take a screenshot."
+            Case 4
+                nIcon.BalloonTipText = "You can use the notes window to save information about the game you are playing, such as cheat codes."
+            Case 5
+                nIcon.BalloonTipText = "The Add and Subtract keys can be used to adjust your volume while playing a game. You can also mute or unmute your system using the Multiply key."
+            Case 6
+                nIcon.BalloonTipText = "Pressing the Numpad arrow keys while playing a game will resize the window."
+            Case Else
+                nIcon.BalloonTipText = "You can unlock disabled features by purchasing Flash Game Studio PRO."
+        End Select
+        nIcon.ShowBalloonTip(8000)
+    End Sub
+
+    Private Sub SetupStore()
+        Initialize(GlobalInfo.fStartup & "/Settings.ini")
+        ' A missing key is written back as empty, so later runs find it and skip the store tab
+        ' until a URL is set.
+        If Exists("StoreURL", SettingsLib.cEncryption.Type.None) = True Then
+            If Read("StoreURL") <> "" Then
+                TabControl1.TabPages.Add("Store")
+                Dim wb As New WebBrowser
+
+                wb.ScriptErrorsSuppressed = True
+                wb.Dock = DockStyle.Fill
+                wb.Navigate(Read("StoreURL"))
+
+                ' The page just added is the last one, so Count - 1 indexes it.
+                TabControl1.TabPages(TabControl1.TabPages.Count - 1).Controls.Add(wb)
+            End If
+        Else
+            Write("StoreURL", "")
+        End If
+    End Sub
+
+    Private Sub SetMiscSettings()
+        ' This is a shared static flag, so it turns off the cross-thread check for every control,
+        ' not just this form.
+        CheckForIllegalCrossThreadCalls = False
+        '//Display the Total game amount
+        lbTotalGames.Text = "You have a total of " & lvFlash.Items.Count & " games installed."
+
+        '//Check if "Update On Startup" is enabled in settings
+        Initialize(GlobalInfo.fSettings)
+        If Read("UpdateCheck") = "True" Then
+            StartupUpdateCheck.Start()
+        End If
+
+        '//Hide Tray Icon if Send To Tray in Settings is Disabled
+        If Read("SendTray") = "True" Then
+            tmrTray.Start()
+        Else
+            tmrTray.Stop()
+        End If
+
+        '//Set Browser Title
+        Dim wbTitle As String = CStr(Read("WebTabText"))
+        Dim wbHomepage As String = CStr(Read("WebTabURL"))
+        Dim sTit As String = CStr(Read("Title"))
+
+        If sTit <> "" Then Text = sTit.Trim & " - Powered by Flash Game Studio" Else Text = "Flash Game Studio"
+        ' Assumes at least four tab pages exist; the web tab is the fourth.
+        If wbTitle <> "" Then TabControl1.TabPages.Item(3).Text = wbTitle
+        If wbHomepage <> "" Then
+            ' A homepage on the game site host is not loaded, and the window title reverts to the
+            ' default.
+            If wbHomepage.Contains("www.gamesite.example") = False Then
+                Browser.Navigate(wbHomepage)
+            Else
+                Text = "Flash Game Studio"
+            End If
+        End If
+
+        '//Set times ran
+        Dim timesRan As Integer = Convert.ToInt32(Read("TimesRan"))
+        ' If "TimesRan" holds 4, this writes "5" and the label reports 5 launches.
+        Edit("TimesRan", CType(timesRan + 1, String))
+        lbRanFGS.Text = "You have launched Flash Game Studio " & timesRan + 1 & " times."
+        lbDirSize.Text = "You have " & GetFolderSize(GlobalInfo.fData, True) & "mb worth of items in your flash library."
+    End Sub
+#End Region
+#Region "Request Privileges"
+    Private Sub VerifyPrivileges()
+        ' Elevation is requested only for installs under Program Files on Vista or later, where
+        ' UAC blocks writes there without admin rights.
+        If Application.StartupPath.Contains("Program Files") = True Then
+            If UAC.IsVistaOrHigher Then
+                If Not UAC.IsAdmin Then
+                    UAC.RestartAsAdmin()
+                End If
+            End If
+        End If
+    End Sub
+#End Region
+End Class
+End Namespace
