@@ -13,7 +13,7 @@ Partial Public Class frmMain
 
 #Region "Paint"
     Private Sub tpNews_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles tpNews.Paint
-        Using g As Graphics = e.Graphics
+        Dim g As Graphics = e.Graphics
             ' The three boxes stack with no gap: 80+45 = 125 and 125+160 = 285, ending at 512.
             g.DrawRectangle(Pens.Black, New Rectangle(12, 80, 670, 45))
             g.DrawRectangle(Pens.Black, New Rectangle(12, 125, 670, 160))
@@ -21,12 +21,11 @@ Partial Public Class frmMain
             ' This divider spans only the first two boxes (80 to 284).
             g.DrawLine(Pens.Black, 320, 80, 320, 284)
             g.DrawLine(Pens.Black, 12, 360, 682, 360)
-        End Using
 
     End Sub
 
     Private Sub tpFav_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles tpFav.Paint
-        Using g As Graphics = e.Graphics
+        Dim g As Graphics = e.Graphics
             'Big Rectangle
             g.DrawRectangle(Pens.Black, New Rectangle(43, 85, 600, 400))
             'Columns
@@ -45,7 +44,6 @@ Partial Public Class frmMain
             g.DrawLine(Pens.Black, 43, 357, 643, 357)
             g.DrawLine(Pens.Black, 43, 247, 643, 247)
             g.DrawLine(Pens.Black, 43, 383, 643, 383)
-        End Using
     End Sub
 #End Region
 #Region "Drag N Drop"
@@ -214,6 +212,127 @@ Partial Public Class frmMain
         Edit("TimesRan", CType(timesRan + 1, String))
         lbRanFGS.Text = "You have launched Flash Game Studio " & timesRan + 1 & " times."
         lbDirSize.Text = "You have " & GetFolderSize(GlobalInfo.fData, True) & "mb worth of items in your flash library."
+    End Sub
+
+    Private Sub SetupSplash()
+        ' Runs before VerifyFiles: with no Settings.ini yet, the default holds and the splash shows.
+        If File.Exists(GlobalInfo.fSettings) Then
+            Initialize(GlobalInfo.fSettings)
+            If Read("DisplaySplash") <> "True" Then
+                showAd = True
+                Exit Sub
+            End If
+        End If
+        frmSplash.Show()
+        tmrSplashDelay.Start()
+    End Sub
+
+    Private Sub VerifyFiles()
+        If Not Directory.Exists(GlobalInfo.fData) Then Directory.CreateDirectory(GlobalInfo.fData)
+        If File.Exists(GlobalInfo.fSettings) Then Exit Sub
+        ' Every key the program reads, at the Options window's defaults, so that Edit finds them.
+        Initialize(GlobalInfo.fSettings)
+        For Each Setting As String In {"DisplayTips|True", "DisplaySplash|True", "SendTray|True", "AutoMaximize|False", "UpdateCheck|False", "SaveFormat|PNG", "TimesRan|0", "Title|", "WebTabText|", "WebTabURL|"}
+            Write(Setting.Split("|"c)(0), Setting.Split("|"c)(1))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Each Data/name/name.ini becomes a Flash in FlashList, a thumbnail in ThumbList and an item in
+    ''' lvFlash; a folder without its .ini is skipped.
+    ''' </summary>
+    Private Sub LoadGameList()
+        For Each Folder As String In Directory.GetDirectories(GlobalInfo.fData)
+            Dim iniFile As String = GlobalInfo.fData & Path.GetFileName(Folder) & "/" & Path.GetFileName(Folder) & ".ini"
+            If Not File.Exists(iniFile) Then Continue For
+            Initialize(iniFile)
+            Dim FlashInfo As New Flash
+            FlashInfo.Name = Read("Name")
+            FlashInfo.SWF = Read("SWF")
+            FlashInfo.Image = Read("Image")
+            FlashInfo.Width = Read("Width")
+            FlashInfo.Height = Read("Height")
+            FlashInfo.Favorited = Read("Favorited") = "True"
+            FlashInfo.FavoriteIndex = Read("FavIndex")
+            ' frmNotes stores the lines of the notes joined by tabs.
+            FlashInfo.Notes = CStr(Read("Notes")).Replace(vbTab, Environment.NewLine)
+
+            Using fsOriginal As New FileStream(FlashInfo.Image, FileMode.Open, FileAccess.Read)
+                GlobalInfo.ThumbList.Images.Add(Image.FromStream(fsOriginal))
+            End Using
+            FlashInfo.ImageIndex = GlobalInfo.ThumbList.Images.Count - 1
+            GlobalInfo.FlashList.Add(FlashInfo)
+
+            Dim thumbItem As New ListViewItem(FlashInfo.Name)
+            thumbItem.SubItems.Add(If(FlashInfo.Favorited, "Yes", "No"))
+            thumbItem.ImageIndex = FlashInfo.ImageIndex
+            lvFlash.Items.Add(thumbItem)
+        Next
+    End Sub
+
+    Private Sub LoadFavorites()
+        For Each FlashInfo As Flash In GlobalInfo.FlashList
+            If FlashInfo.Favorited Then
+                Dim fav As PictureBox = DirectCast(tpFav.Controls("pbFav" & FlashInfo.FavoriteIndex), PictureBox)
+                Using iImage As New FileStream(FlashInfo.Image, FileMode.Open, FileAccess.Read)
+                    fav.Image = Image.FromStream(iImage)
+                End Using
+                fav.Tag = FlashInfo.Name
+                tpFav.Controls("lbFav" & FlashInfo.FavoriteIndex).Text = FlashInfo.Name
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The announcement lies beside the version file that GlobalInfo.UpdateAvailable reads.
+    ''' </summary>
+    Private Sub DownloadAnnouncement()
+        Try
+            rtbAnnouncement.Text = New System.Net.WebClient().DownloadString("http://updates.example/script/FGSAnnouncement.txt")
+        Catch ex As Exception
+            Write_Error("DownloadAnnouncement", ex.Message, My.Computer.Clock.LocalTime.ToString)
+            rtbAnnouncement.Text = "No announcement could be downloaded."
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A .swf given as the argument is played as a dropped file is.
+    ''' </summary>
+    Private Sub CheckCommandLine()
+        If My.Application.CommandLineArgs.Count = 0 Then Exit Sub
+        Dim Args As New DataObject(DataFormats.FileDrop, My.Application.CommandLineArgs.ToArray)
+        frmMain_DragDrop(Me, New DragEventArgs(Args, 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+    End Sub
+
+    ''' <summary>
+    ''' The size of the folder's files in megabytes.
+    ''' </summary>
+    Private Function GetFolderSize(ByVal Folder As String, ByVal IncludeSubfolders As Boolean) As Double
+        Dim Bytes As Long = 0
+        For Each FilePath As String In Directory.GetFiles(Folder, "*", If(IncludeSubfolders, SearchOption.AllDirectories, SearchOption.TopDirectoryOnly))
+            Bytes += New FileInfo(FilePath).Length
+        Next
+        Return Math.Round(Bytes / 1048576, 2)
+    End Function
+
+    Private Sub tmrSplashDelay_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrSplashDelay.Tick
+        ' Stopped first: hiding the splash opens the ad as a dialog, whose loop keeps timers running.
+        tmrSplashDelay.Stop()
+        frmSplash.Hide()
+        frmSplash.Close()
+    End Sub
+
+    Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' With the splash off, the ad opens here, once, instead of after the splash.
+        If loadAd AndAlso showAd Then
+            showAd = False
+            frmAd.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub tmrTimeRunning_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrTimeRunning.Tick
+        TimeRunning += 1
+        lbTimeRunning.Text = "Flash Game Studio has been running for " & TimeRunning & " seconds."
     End Sub
 #End Region
 #Region "Request Privileges"

@@ -16,6 +16,9 @@ End Structure
 
 Public Class cEncryption
     Public Enum Type
+        ' Both plain: Exists treats 0 as a key stored without encryption, as the CC keys are.
+        None = 0
+        CryptoAPI = 0
         TripleDES = 1
         DES = 2
         Rijndael = 3
