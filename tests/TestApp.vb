@@ -1,0 +1,129 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Puts the program's data in a new temporary folder, closes every window the last test left,
+''' closes each dialog the program opens (remembering its title and text), and raises the events
+''' that only the system raises.
+''' </summary>
+Public Module TestApp
+    Public ReadOnly Repo As String = RepoOf()
+    Public Dialogs As New List(Of String)
+
+    Private Function RepoOf(<Runtime.CompilerServices.CallerFilePath> Optional ByVal Source As String = "") As String
+        Return Path.GetFullPath(Path.GetDirectoryName(Source) & "/..")
+    End Function
+    Public Root As String
+    Private WithEvents Closer As New Timer With {.Interval = 50}
+
+    ''' <summary>
+    ''' A fresh program: data in a new folder, the web hosts' stand-in as the proxy, no windows.
+    ''' </summary>
+    Public Sub Reset(Optional ByVal DisplaySplash As Boolean = False)
+        Root = Path.Combine(Path.GetTempPath(), "fgs-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Root)
+        GlobalInfo.fData = Root & "/Data/"
+        GlobalInfo.fSettings = Root & "/Settings.ini"
+        If Not DisplaySplash Then File.WriteAllText(GlobalInfo.fSettings, "DisplaySplash|False" & vbLf)
+        Restart()
+    End Sub
+
+    ''' <summary>
+    ''' The program closed and started again on the same data.
+    ''' </summary>
+    Public Sub Restart()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            f.Dispose()
+        Next
+        GlobalInfo.FlashList.Clear()
+        GlobalInfo.VarList.Clear()
+        GlobalInfo.SSList.Clear()
+        GlobalInfo.ThumbList.Images.Clear()
+        GlobalInfo.ContextCount = 0
+        File.Delete(ErrorLog)
+        Dialogs.Clear()
+        StartWeb()
+        Closer.Stop()
+        Closer.Start()
+    End Sub
+
+    Public ReadOnly Property ErrorLog As String
+        Get
+            Return Application.StartupPath & "/Error_Log.txt"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' stubs/nginx.conf, the stand-in for the program's web hosts, as the proxy of every request.
+    ''' </summary>
+    Public Sub StartWeb()
+        System.Net.WebRequest.DefaultWebProxy = New System.Net.WebProxy("http://127.0.0.1:18080")
+        If File.Exists("/tmp/fgs-web.pid") Then Exit Sub
+        Process.Start("nginx", "-p """ & Repo & "/stubs/"" -c nginx.conf").WaitForExit()
+    End Sub
+
+    Public ReadOnly Property Main As frmMain
+        Get
+            Return My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Public ReadOnly Property Game As frmGame
+        Get
+            Return My.MyProject.Forms.frmGame
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Shows the main window as the program starts it: Load, then Shown.
+    ''' </summary>
+    Public Sub StartMain()
+        Main.Show()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Writes a game into Data/ as frmManual does: its .swf, .png and .ini.
+    ''' </summary>
+    Public Sub AddGame(ByVal Name As String, Optional ByVal FavIndex As Integer = 0, Optional ByVal Notes As String = "")
+        Dim Folder As String = GlobalInfo.fData & Name & "/"
+        Directory.CreateDirectory(Folder)
+        File.WriteAllText(Folder & Name & ".swf", "FWS")
+        Using Img As New Bitmap(70, 70)
+            Img.Save(Folder & Name & ".png", Imaging.ImageFormat.Png)
+        End Using
+        File.WriteAllText(Folder & Name & ".ini", String.Join(vbLf, {"Name|" & Name, "SWF|" & Folder & Name & ".swf", "Image|" & Folder & Name & ".png", "Width|500", "Height|400", "Favorited|" & (FavIndex > 0).ToString, "FavIndex|" & FavIndex, "Notes|" & Notes}) & vbLf)
+    End Sub
+
+    Public Function IniValue(ByVal IniFile As String, ByVal Key As String) As String
+        For Each Line As String In File.ReadAllLines(IniFile)
+            If Line.StartsWith(Key & "|") Then Return Line.Substring(Key.Length + 1)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Raises a timer's Tick as the system does.
+    ''' </summary>
+    Public Sub Tick(ByVal Timer As Timer)
+        Raise(Timer, "OnTick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Raises an event through its protected On method, as the system does.
+    ''' </summary>
+    Public Sub Raise(ByVal Target As Object, ByVal OnEvent As String, ByVal Args As EventArgs)
+        Target.GetType.GetMethod(OnEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
+    End Sub
+
+    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If f.Modal Then
+                Dim Message = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Dialogs.Add(f.Text & If(Message Is Nothing, "", "|" & Message.GetValue(f)))
+                f.Close()
+            End If
+        Next
+    End Sub
+End Module
