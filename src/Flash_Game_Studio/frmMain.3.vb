@@ -335,6 +335,151 @@ Partial Public Class frmMain
         lbTimeRunning.Text = "Flash Game Studio has been running for " & TimeRunning & " seconds."
     End Sub
 #End Region
+#Region "Library"
+    ''' <summary>
+    ''' The Flash in FlashList named by lvFlash's selected item, or Nothing when none is selected.
+    ''' </summary>
+    Private Function SelectedFlash() As Flash
+        If lvFlash.SelectedItems.Count = 0 Then Return Nothing
+        Return GlobalInfo.FlashList.Find(Function(f) f.Name = lvFlash.SelectedItems(0).Text)
+    End Function
+
+    Private Sub btnPlay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPlay.Click, PlayToolStripMenuItem.Click
+        Dim FlashInfo As Flash = SelectedFlash()
+        If FlashInfo IsNot Nothing Then GlobalInfo.Play(FlashInfo)
+    End Sub
+
+    Private Sub btnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click, EditToolStripMenuItem.Click, EditToolStripMenuItem1.Click
+        Dim FlashInfo As Flash = SelectedFlash()
+        If FlashInfo Is Nothing Then Exit Sub
+        GlobalInfo.EditFlash = FlashInfo.Name
+        frmEdit.Show()
+        Me.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Removes the selected game for good: its folder, entry, item, favourite tile and tray shortcut.
+    ''' </summary>
+    Private Sub btnRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRemove.Click, RemoveToolStripMenuItem.Click, RemoveToolStripMenuItem1.Click
+        Dim FlashInfo As Flash = SelectedFlash()
+        If FlashInfo Is Nothing Then Exit Sub
+        If FlashInfo.Favorited Then ClearFavoriteTile(FlashInfo.FavoriteIndex)
+        GlobalInfo.DeleteShortcut(FlashInfo.Name)
+        Directory.Delete(GlobalInfo.fData & FlashInfo.Name, True)
+        GlobalInfo.FlashList.Remove(FlashInfo)
+        lvFlash.SelectedItems(0).Remove()
+        lbTotalGames.Text = "You have a total of " & lvFlash.Items.Count & " games installed."
+    End Sub
+
+    Private Sub ClearFavoriteTile(ByVal FavIndex As Integer)
+        Dim fav As PictureBox = DirectCast(tpFav.Controls("pbFav" & FavIndex), PictureBox)
+        fav.Image = My.Resources.NoFlash
+        fav.Tag = "No Favorite"
+        tpFav.Controls("lbFav" & FavIndex).Text = "No Favorite"
+    End Sub
+
+    Private Sub btnFavorite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFavorite.Click, FavoriteToolStripMenuItem.Click
+        Dim FlashInfo As Flash = SelectedFlash()
+        If FlashInfo Is Nothing Then Exit Sub
+        GlobalInfo.Favorite(FlashInfo)
+        If FlashInfo.Favorited Then lvFlash.SelectedItems(0).SubItems(1).Text = "Yes"
+    End Sub
+
+    Private Sub ClearFavoritesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearFavoritesToolStripMenuItem.Click
+        For Each FlashInfo As Flash In GlobalInfo.FlashList
+            If FlashInfo.Favorited Then
+                ClearFavoriteTile(FlashInfo.FavoriteIndex)
+                FlashInfo.Favorited = False
+                FlashInfo.FavoriteIndex = 0
+                Initialize(GlobalInfo.fData & FlashInfo.Name & "/" & FlashInfo.Name & ".ini")
+                Edit("Favorited", "False")
+                Edit("FavIndex", "0")
+            End If
+        Next
+        For Each Item As ListViewItem In lvFlash.Items
+            Item.SubItems(1).Text = "No"
+        Next
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+        lvFlash.LargeImageList = GlobalInfo.ThumbList
+        lvFlash.View = View.LargeIcon
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
+        lvFlash.View = View.Details
+    End Sub
+
+    ''' <summary>
+    ''' The selected game's screenshots, found as frmGame finds those of the game being played.
+    ''' </summary>
+    Private Sub ViewScreenshotsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewScreenshotsToolStripMenuItem.Click
+        Dim FlashInfo As Flash = SelectedFlash()
+        If FlashInfo Is Nothing Then Exit Sub
+        If frmScreenshot.Visible Then
+            frmScreenshot.BringToFront()
+            Exit Sub
+        End If
+        SSList.Clear()
+        Dim Folder As String = GlobalInfo.fData & FlashInfo.Name & "/Screenshots/"
+        If Directory.Exists(Folder) Then SSList.AddRange(Directory.GetFiles(Folder).Where(Function(SS) {".jpg", ".jpeg", ".png", ".bmp", ".gif", ".tiff"}.Any(Function(Ext) SS.EndsWith(Ext))))
+        If SSList.Count = 0 Then
+            MessageBox.Show("You have no screenshots for this game.", "No Screenshots", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            frmScreenshot.Show()
+        End If
+    End Sub
+
+    Private Sub ViewNotesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewNotesToolStripMenuItem.Click
+        Dim FlashInfo As Flash = SelectedFlash()
+        If FlashInfo Is Nothing Then Exit Sub
+        If frmNotes.Visible Then
+            frmNotes.BringToFront()
+            Exit Sub
+        End If
+        frmNotes.TextBox1.Text = If(FlashInfo.Notes = "", "You have no notes for this game! Type some here.", FlashInfo.Notes)
+        frmNotes.Text = FlashInfo.Name & " Notes"
+        frmNotes.Show()
+    End Sub
+
+    Private Sub ManuallyToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ManuallyToolStripMenuItem.Click
+        frmManual.ShowDialog()
+    End Sub
+
+    Private Sub UsingINIFilesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UsingINIFilesToolStripMenuItem.Click
+        If ofdAddIni.ShowDialog = DialogResult.OK Then bwAddINIs.RunWorkerAsync()
+    End Sub
+
+    ''' <summary>
+    ''' Each chosen .ini (Name, SWF, Image, Width, Height) is installed as frmManual installs a game;
+    ''' a name already installed is skipped.
+    ''' </summary>
+    Private Sub bwAddINIs_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bwAddINIs.DoWork
+        For Each iniFile As String In ofdAddIni.FileNames
+            Initialize(iniFile)
+            Dim Game() As String = {Read("Name"), Read("SWF"), Read("Image"), Read("Width"), Read("Height")}
+            If Directory.Exists(GlobalInfo.fData & Game(0)) Then Continue For
+            ' The default forms belong to the window's thread, so frmManual does its work there.
+            Invoke(New Action(Of String())(AddressOf AddManually), New Object() {Game})
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Installs a game through frmManual: Name, SWF, Image (empty for a generated one), Width, Height.
+    ''' </summary>
+    Private Sub AddManually(ByVal Game() As String)
+        frmManual.tbName.Text = Game(0)
+        frmManual.tbSWF.Text = Game(1)
+        frmManual.tbImage.Text = Game(2)
+        frmManual.nudWidth.Value = Game(3)
+        frmManual.nudHeight.Value = Game(4)
+        frmManual.btnAdd_Click(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub StreamToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StreamToolStripMenuItem.Click
+        TabControl1.SelectedTab = tpBrowser
+    End Sub
+#End Region
 #Region "Request Privileges"
     Private Sub VerifyPrivileges()
         ' Elevation is requested only for installs under Program Files on Vista or later, where

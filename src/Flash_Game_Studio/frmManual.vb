@@ -6,7 +6,7 @@ Imports SettingsLib.Settings
 Namespace Flash_Game_Studio
 Public Class frmManual
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+    Friend Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         ' The game name is the folder name, so an existing folder counts as an installed game.
         If (Directory.Exists(GlobalInfo.fData & tbName.Text) = True) Then
             MessageBox.Show(tbName.Text & " is already installed.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -42,7 +42,7 @@ Public Class frmManual
         Else
 
             Try
-                Dim WebRequest As WebRequest = WebRequest.Create(tbSWF.Text)
+                Dim WebRequest As WebRequest = WebRequest.Create(tbImage.Text)
                 WebRequest.GetResponse()
                 wClient.DownloadFile(tbImage.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png")
                 FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
