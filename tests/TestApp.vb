@@ -10,6 +10,11 @@ Imports System.Reflection
 Public Module TestApp
     Public ReadOnly Repo As String = RepoOf()
     Public Dialogs As New List(Of String)
+    ''' <summary>
+    ''' What the next dialog with a text box (an InputBox) is answered with; otherwise dialogs are
+    ''' cancelled.
+    ''' </summary>
+    Public Answer As String
 
     Private Function RepoOf(<Runtime.CompilerServices.CallerFilePath> Optional ByVal Source As String = "") As String
         Return Path.GetFullPath(Path.GetDirectoryName(Source) & "/..")
@@ -25,8 +30,11 @@ Public Module TestApp
         Directory.CreateDirectory(Root)
         GlobalInfo.fData = Root & "/Data/"
         GlobalInfo.fSettings = Root & "/Settings.ini"
-        If Not DisplaySplash Then File.WriteAllText(GlobalInfo.fSettings, "DisplaySplash|False" & vbLf)
         Restart()
+        If DisplaySplash Then Exit Sub
+        ' The settings of a program that has run before, with the splash turned off.
+        GetType(frmMain).GetMethod("VerifyFiles", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing)
+        SettingsLib.Settings.Edit("DisplaySplash", "False")
     End Sub
 
     ''' <summary>
@@ -43,6 +51,7 @@ Public Module TestApp
         GlobalInfo.ContextCount = 0
         File.Delete(ErrorLog)
         Dialogs.Clear()
+        Answer = Nothing
         StartWeb()
         Closer.Stop()
         Closer.Start()
@@ -96,6 +105,20 @@ Public Module TestApp
         File.WriteAllText(Folder & Name & ".ini", String.Join(vbLf, {"Name|" & Name, "SWF|" & Folder & Name & ".swf", "Image|" & Folder & Name & ".png", "Width|500", "Height|400", "Favorited|" & (FavIndex > 0).ToString, "FavIndex|" & FavIndex, "Notes|" & Notes}) & vbLf)
     End Sub
 
+    ''' <summary>
+    ''' Holds keys down on the X display (xdotool), as a person does, for the given work.
+    ''' </summary>
+    Public Sub HoldKeys(ByVal Keys As String, ByVal Work As Action)
+        Process.Start("xdotool", "keydown " & Keys).WaitForExit()
+        Try
+            Application.DoEvents()
+            Work()
+        Finally
+            Process.Start("xdotool", "keyup " & Keys).WaitForExit()
+            Application.DoEvents()
+        End Try
+    End Sub
+
     Public Function IniValue(ByVal IniFile As String, ByVal Key As String) As String
         For Each Line As String In File.ReadAllLines(IniFile)
             If Line.StartsWith(Key & "|") Then Return Line.Substring(Key.Length + 1)
@@ -122,7 +145,14 @@ Public Module TestApp
             If f.Modal Then
                 Dim Message = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Dialogs.Add(f.Text & If(Message Is Nothing, "", "|" & Message.GetValue(f)))
-                f.Close()
+                Dim Box As TextBox = f.Controls.OfType(Of TextBox).FirstOrDefault
+                If Answer IsNot Nothing AndAlso Box IsNot Nothing Then
+                    Box.Text = Answer
+                    Answer = Nothing
+                    f.DialogResult = DialogResult.OK
+                Else
+                    f.Close()
+                End If
             End If
         Next
     End Sub

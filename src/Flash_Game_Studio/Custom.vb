@@ -143,6 +143,7 @@ Module Custom
         Public Function FreezeValue(ByVal Value As String)
             Try
                 frmVarControl.lbFrozen.Items.Add(Name)
+                Me.sValue = Value
                 Frozen = True
                 VarList.Add(Me)
                 frmVarControl.tmrFreeze.Start()

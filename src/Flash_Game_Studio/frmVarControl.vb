@@ -126,7 +126,7 @@ Public Class frmVarControl
     End Sub
 
     Private Sub frmVarControl_Load(ByVal sender As Object, _
-                                  ByVal e As System.EventArgs)
+                                  ByVal e As System.EventArgs) Handles MyBase.Load
 
         For Each var As Custom.FlashVar In VarList
             If var.Frozen = True Then
