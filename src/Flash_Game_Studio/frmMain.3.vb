@@ -105,6 +105,7 @@ Partial Public Class frmMain
         VerifyFiles()
         LoadGameList()
         LoadFavorites()
+        LoadShortcuts()
 
         'Here all we do is download the announcement.
         DownloadAnnouncement()
@@ -479,6 +480,91 @@ Partial Public Class frmMain
     Private Sub StreamToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StreamToolStripMenuItem.Click
         TabControl1.SelectedTab = tpBrowser
     End Sub
+#End Region
+#Region "Tray, Options and Help"
+    ''' <summary>
+    ''' Runs while SendTray is on: a minimized window goes to the tray.
+    ''' </summary>
+    Private Sub tmrTray_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrTray.Tick
+        If WindowState = FormWindowState.Minimized Then
+            Hide()
+            nIcon.Visible = True
+        End If
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        Show()
+        WindowState = FormWindowState.Normal
+        nIcon.Visible = False
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Each tray shortcut that frmOptions saved as CC1, CC2, ... becomes its tray item again.
+    ''' </summary>
+    Private Sub LoadShortcuts()
+        Initialize(GlobalInfo.fSettings)
+        For Each Setting As SettingsLib.SettingObject In ReadAll()
+            If Setting.Name.StartsWith("CC") AndAlso IsNumeric(Setting.Name.Substring(2)) Then
+                Dim Shortcut As New ToolStripMenuItem(Setting.Value)
+                AddHandler Shortcut.Click, AddressOf GlobalInfo.cmsTray_Click
+                cmsTray.Items.Insert(0, Shortcut)
+                GlobalInfo.ContextCount = Math.Max(GlobalInfo.ContextCount, CInt(Setting.Name.Substring(2)))
+            End If
+        Next
+    End Sub
+
+    Private Sub OptionsToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionsToolStripMenuItem1.Click
+        frmOptions.Show()
+        ' After frmOptions_Load, which clears both lists.
+        For Each FlashInfo As Flash In GlobalInfo.FlashList
+            If cmsTray.Items.Cast(Of ToolStripItem).Any(Function(Item) Item.Text = FlashInfo.Name) Then
+                frmOptions.cmbRemove.Items.Add(FlashInfo.Name)
+            Else
+                frmOptions.cmbAdd.Items.Add(FlashInfo.Name)
+            End If
+        Next
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        MessageBox.Show(My.Application.Info.Title & " " & My.Application.Info.Version.ToString, "About", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub ErrorLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ErrorLogToolStripMenuItem.Click
+        If File.Exists(Application.StartupPath & "/Error_Log.txt") Then
+            Process.Start(Application.StartupPath & "/Error_Log.txt")
+        Else
+            MessageBox.Show("No errors have been logged.", "Error Log", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+
+    Private Sub ManualToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ManualToolStripMenuItem.Click
+        Process.Start("http://vendor.example/manual/")
+    End Sub
+
+    Private Sub UpdateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem.Click
+        If Not OfferUpdate() Then MessageBox.Show("You have the latest version of Flash Game Studio.", "Update", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Started at load when UpdateCheck is on: checks once and speaks only of an update.
+    ''' </summary>
+    Private Sub StartupUpdateCheck_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartupUpdateCheck.Tick
+        StartupUpdateCheck.Stop()
+        OfferUpdate()
+    End Sub
+
+    ''' <summary>
+    ''' When an update is there, says so and offers to open the vendor's site; False when there is none.
+    ''' </summary>
+    Private Function OfferUpdate() As Boolean
+        If Not GlobalInfo.UpdateAvailable() Then Return False
+        If MessageBox.Show("A new version of Flash Game Studio is available. Open the website to get it?", "Update", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then Process.Start("http://vendor.example")
+        Return True
+    End Function
 #End Region
 #Region "Request Privileges"
     Private Sub VerifyPrivileges()

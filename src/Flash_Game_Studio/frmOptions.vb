@@ -32,7 +32,7 @@ Public Class frmOptions
             Case False
                 cbSplash.CheckState = CheckState.Unchecked
         End Select
-        Select Case SettingsLib.Settings.Read("CheckUpdates")
+        Select Case SettingsLib.Settings.Read("UpdateCheck")
             Case True
                 cbUpdate.CheckState = CheckState.Checked
             Case False
