@@ -68,8 +68,12 @@ Public Module TestApp
     ''' </summary>
     Public Sub StartWeb()
         System.Net.WebRequest.DefaultWebProxy = New System.Net.WebProxy("http://127.0.0.1:18080")
-        If File.Exists("/tmp/fgs-web.pid") Then Exit Sub
-        Process.Start("nginx", "-p """ & Repo & "/stubs/"" -c nginx.conf").WaitForExit()
+        Try
+            Using Probe As New System.Net.Sockets.TcpClient("127.0.0.1", 18080)
+            End Using
+        Catch ex As System.Net.Sockets.SocketException
+            Process.Start("nginx", "-p """ & Repo & "/stubs/"" -c nginx.conf").WaitForExit()
+        End Try
     End Sub
 
     Public ReadOnly Property Main As frmMain
