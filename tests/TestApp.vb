@@ -131,6 +131,16 @@ Public Module TestApp
     End Function
 
     ''' <summary>
+    ''' Waits for the window manager to bring the main window to the state.
+    ''' </summary>
+    Public Sub WaitForState(ByVal State As FormWindowState)
+        Dim Until As Date = Now.AddSeconds(5)
+        While Main.WindowState <> State AndAlso Now < Until
+            Application.DoEvents()
+        End While
+    End Sub
+
+    ''' <summary>
     ''' Raises a timer's Tick as the system does.
     ''' </summary>
     Public Sub Tick(ByVal Timer As Timer)

@@ -4,13 +4,6 @@
 Public Class TrayTests
     Private ReadOnly VersionFile As String = Repo & "/stubs/web/updates.example/script/FGSVersion.txt"
 
-    Private Sub WaitForState(ByVal State As FormWindowState)
-        Dim Until As Date = Now.AddSeconds(5)
-        While Main.WindowState <> State AndAlso Now < Until
-            Application.DoEvents()
-        End While
-    End Sub
-
     <Fact>
     Public Sub MinimizedWindowGoesToTrayAndOpenBringsItBack()
         TestApp.Reset()

@@ -300,9 +300,7 @@ Partial Public Class frmMain
     ''' A .swf given as the argument is played as a dropped file is.
     ''' </summary>
     Private Sub CheckCommandLine()
-        If My.Application.CommandLineArgs.Count = 0 Then Exit Sub
-        Dim Args As New DataObject(DataFormats.FileDrop, My.Application.CommandLineArgs.ToArray)
-        frmMain_DragDrop(Me, New DragEventArgs(Args, 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+        If My.Application.CommandLineArgs.Count > 0 Then PlayAsDropped(My.Application.CommandLineArgs.ToArray)
     End Sub
 
     ''' <summary>
@@ -565,6 +563,146 @@ Partial Public Class frmMain
         If MessageBox.Show("A new version of Flash Game Studio is available. Open the website to get it?", "Update", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then Process.Start("http://vendor.example")
         Return True
     End Function
+#End Region
+#Region "Web Tab and Saves"
+    Private Sub BackToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackToolStripMenuItem.Click
+        Browser.GoBack()
+    End Sub
+
+    Private Sub ForwardToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ForwardToolStripMenuItem.Click
+        Browser.GoForward()
+    End Sub
+
+    Private Sub RefreshToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
+        Browser.Refresh()
+    End Sub
+
+    Private Sub MaximizeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaximizeToolStripMenuItem.Click
+        WindowState = If(WindowState = FormWindowState.Maximized, FormWindowState.Normal, FormWindowState.Maximized)
+    End Sub
+
+    ''' <summary>
+    ''' With AutoMaximize on, the Web tab has the window maximized, the other tabs at its normal size.
+    ''' </summary>
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        Initialize(GlobalInfo.fSettings)
+        If Read("AutoMaximize") <> "True" Then Exit Sub
+        WindowState = If(TabControl1.SelectedTab Is tpBrowser, FormWindowState.Maximized, FormWindowState.Normal)
+    End Sub
+
+    ''' <summary>
+    ''' The SWF a page shows: its address when that is a .swf, else the first .swf the page embeds
+    ''' (resolved against the address); "" when there is none.
+    ''' </summary>
+    Friend Function FindSwf(ByVal Address As String, ByVal Page As String) As String
+        If Address Is Nothing Then Return ""
+        If Address.EndsWith(".swf") Then Return Address
+        Dim Embedded As Match = Regex.Match(If(Page, ""), "[^""'\s=]+\.swf", RegexOptions.IgnoreCase)
+        If Not Embedded.Success Then Return ""
+        Return New Uri(New Uri(Address), Embedded.Value).ToString
+    End Function
+
+    Private Function BrowserSwf() As String
+        Return FindSwf(If(Browser.Url Is Nothing, Nothing, Browser.Url.ToString), If(Browser.Document Is Nothing, "", Browser.DocumentText))
+    End Function
+
+    Private Sub AddToFGS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddToFGS.Click
+        Dim Swf As String = BrowserSwf()
+        If Swf = "" OrElse bwAdd.IsBusy Then Exit Sub
+        frmDownload.Show()
+        bwAdd.RunWorkerAsync(Swf)
+    End Sub
+
+    ''' <summary>
+    ''' Downloads the SWF given as the argument with WC, then installs it as frmManual installs a game,
+    ''' named after its file; an installed name is not downloaded again.
+    ''' </summary>
+    Private Sub bwAdd_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bwAdd.DoWork
+        Dim Name As String = Path.GetFileNameWithoutExtension(New Uri(CStr(e.Argument)).LocalPath)
+        If Directory.Exists(GlobalInfo.fData & Name) Then
+            Invoke(New MethodInvoker(AddressOf frmDownload.Close))
+            Exit Sub
+        End If
+        Dim Download As String = Path.GetTempFileName()
+        If WC.DownloadFileWithProgress(e.Argument, Download) Then
+            Invoke(New Action(Of String())(AddressOf AddManually), New Object() {New String() {Name, Download, "", "500", "400"}})
+        End If
+        File.Delete(Download)
+    End Sub
+
+    ' WC raises its events on bwAdd's thread; frmDownload lives on the window's.
+    Private Sub WC_FileDownloadSizeObtained(ByVal iFileSize As Long) Handles WC.FileDownloadSizeObtained
+        Invoke(New MethodInvoker(Sub() frmDownload.pbProgress.Maximum = CInt(Math.Max(iFileSize, 1))))
+    End Sub
+
+    Private Sub WC_AmountDownloadedChanged(ByVal iNewProgress As Long) Handles WC.AmountDownloadedChanged
+        Invoke(New MethodInvoker(Sub()
+                                     frmDownload.pbProgress.Value = CInt(Math.Min(iNewProgress, frmDownload.pbProgress.Maximum))
+                                     frmDownload.lbProgress.Text = iNewProgress & " of " & frmDownload.pbProgress.Maximum & " bytes"
+                                 End Sub))
+    End Sub
+
+    Private Sub WC_FileDownloadComplete() Handles WC.FileDownloadComplete
+        Invoke(New MethodInvoker(AddressOf frmDownload.Close))
+    End Sub
+
+    Private Sub WC_FileDownloadFailed(ByVal ex As Exception) Handles WC.FileDownloadFailed
+        Write_Error("bwAdd_DoWork", ex.Message, My.Computer.Clock.LocalTime.ToString)
+        Invoke(New MethodInvoker(AddressOf frmDownload.Close))
+    End Sub
+
+    Private Sub StreamToFGS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StreamToFGS.Click
+        Dim Swf As String = BrowserSwf()
+        If Swf <> "" Then PlayAsDropped({Swf})
+    End Sub
+
+    ''' <summary>
+    ''' Plays the files as frmMain_DragDrop plays files dropped on the window.
+    ''' </summary>
+    Private Sub PlayAsDropped(ByVal Files() As String)
+        frmMain_DragDrop(Me, New DragEventArgs(New DataObject(DataFormats.FileDrop, Files), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+    End Sub
+
+    ''' <summary>
+    ''' The Flash Player's saved games, and their archive in the program's folder.
+    ''' </summary>
+    Private ReadOnly SavesFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Macromedia/Flash Player/#SharedObjects"
+    Private ReadOnly SavesArchive As String = Application.StartupPath & "/Saves.7z"
+
+    Private Sub BackupSavesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackupSavesToolStripMenuItem.Click
+        If Not bwBackupSaves.IsBusy Then bwBackupSaves.RunWorkerAsync()
+    End Sub
+
+    Private Sub bwBackupSaves_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bwBackupSaves.DoWork
+        Call New SevenZipCompressor().CompressDirectory(SavesFolder, SavesArchive)
+    End Sub
+
+    Private Sub bwBackupSaves_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bwBackupSaves.RunWorkerCompleted
+        If e.Error Is Nothing Then
+            MessageBox.Show("Your saved games have been backed up.", "Backup Saves", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            MessageBox.Show("The backup failed: " & e.Error.Message, "Backup Saves", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    Private Sub RestoreSavesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RestoreSavesToolStripMenuItem.Click
+        If Not bwRestoreSaves.IsBusy Then bwRestoreSaves.RunWorkerAsync()
+    End Sub
+
+    Private Sub bwRestoreSaves_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bwRestoreSaves.DoWork
+        e.Result = File.Exists(SavesArchive)
+        If e.Result Then Call New SevenZipExtractor(SavesArchive).ExtractArchive(SavesFolder)
+    End Sub
+
+    Private Sub bwRestoreSaves_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bwRestoreSaves.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("The restore failed: " & e.Error.Message, "Restore Saves", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result Then
+            MessageBox.Show("Your saved games have been restored.", "Restore Saves", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            MessageBox.Show("There is no backup of your saved games to restore.", "Restore Saves", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
 #End Region
 #Region "Request Privileges"
     Private Sub VerifyPrivileges()
