@@ -82,11 +82,12 @@ Public Class StartupTests
         TestApp.Reset()
         Dim Swf As String = Root & "/Dropped.swf"
         File.WriteAllText(Swf, "FWS")
-        GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)({Swf}))
+        Dim CommandLine = GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        CommandLine.SetValue(My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)({Swf}))
         Try
             StartMain()
         Finally
-            GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)({}))
+            CommandLine.SetValue(My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)({}))
         End Try
 
         Assert.True(Game.Visible)
