@@ -20,6 +20,30 @@ Public Class WebTests
         Assert.Equal("", Main.FindSwf(Nothing, ""))
     End Sub
 
+    ''' <summary>
+    ''' The state the form is given, read before it is shown: under Mono a shown window's state is
+    ''' the window manager's, and Mono 6.8 on 64-bit systems never reads it as maximized.
+    ''' </summary>
+    <Fact>
+    Public Sub MaximizeTogglesAndAutoMaximizeFollowsTheWebTab()
+        TestApp.Reset()
+        Main.MaximizeToolStripMenuItem.PerformClick()
+        Assert.Equal(FormWindowState.Maximized, Main.WindowState)
+        Main.MaximizeToolStripMenuItem.PerformClick()
+        Assert.Equal(FormWindowState.Normal, Main.WindowState)
+
+        ' The tabs raise SelectedIndexChanged once their window is made.
+        Dim Tabs As IntPtr = Main.TabControl1.Handle
+        Main.TabControl1.SelectedTab = Main.tpBrowser
+        Assert.Equal(FormWindowState.Normal, Main.WindowState)
+        Main.TabControl1.SelectedTab = Main.tpGames
+        SettingsLib.Settings.Edit("AutoMaximize", "True")
+        Main.TabControl1.SelectedTab = Main.tpBrowser
+        Assert.Equal(FormWindowState.Maximized, Main.WindowState)
+        Main.TabControl1.SelectedTab = Main.tpNews
+        Assert.Equal(FormWindowState.Normal, Main.WindowState)
+    End Sub
+
     <Fact>
     Public Sub DownloadedGameIsInstalledOnceAndFailureIsReported()
         TestApp.Reset()
