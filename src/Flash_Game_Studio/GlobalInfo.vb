@@ -45,6 +45,47 @@ Module GlobalInfo
         frmMain.Hide()
     End Sub
 
+    ''' <summary>
+    ''' Shows the game's screenshots in frmScreenshot, or says it has none.
+    ''' </summary>
+    Public Sub ViewScreenshots(ByVal Name As String)
+        If frmScreenshot.Visible Then
+            frmScreenshot.BringToFront()
+            Exit Sub
+        End If
+
+        SSList.Clear()
+        If Not IO.Directory.Exists(fData & Name & "/Screenshots/") Then IO.Directory.CreateDirectory(fData & Name & "/Screenshots/")
+        Dim Files() As String = IO.Directory.GetFiles(fData & Name & "/Screenshots/")
+        For Each SS In Files
+            If SS.EndsWith(".jpg") Or SS.EndsWith(".jpeg") Or SS.EndsWith(".png") Or SS.EndsWith(".bmp") Or SS.EndsWith(".gif") Or SS.EndsWith(".tiff") Then
+                SSList.Add(SS)
+            End If
+        Next
+        If SSList.Count = 0 Then
+            MessageBox.Show("You have no screenshots for this game.", "No Screenshots", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            frmScreenshot.Show()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the game's notes in frmNotes.
+    ''' </summary>
+    Public Sub ViewNotes(ByVal FlashItem As Flash)
+        If frmNotes.Visible Then
+            frmNotes.BringToFront()
+            Exit Sub
+        End If
+        If FlashItem.Notes = "" Then
+            frmNotes.TextBox1.Text = "You have no notes for this game! Type some here."
+        Else
+            frmNotes.TextBox1.Text = FlashItem.Notes
+        End If
+        frmNotes.Text = FlashItem.Name & " Notes"
+        frmNotes.Show()
+    End Sub
+
     Public Sub Favorite(ByVal Flash As Flash)
         Try
             If Flash.Favorited Then Exit Sub

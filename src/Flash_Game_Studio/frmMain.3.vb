@@ -409,36 +409,14 @@ Partial Public Class frmMain
         lvFlash.View = View.Details
     End Sub
 
-    ''' <summary>
-    ''' The selected game's screenshots, found as frmGame finds those of the game being played.
-    ''' </summary>
     Private Sub ViewScreenshotsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewScreenshotsToolStripMenuItem.Click
         Dim FlashInfo As Flash = SelectedFlash()
-        If FlashInfo Is Nothing Then Exit Sub
-        If frmScreenshot.Visible Then
-            frmScreenshot.BringToFront()
-            Exit Sub
-        End If
-        SSList.Clear()
-        Dim Folder As String = GlobalInfo.fData & FlashInfo.Name & "/Screenshots/"
-        If Directory.Exists(Folder) Then SSList.AddRange(Directory.GetFiles(Folder).Where(Function(SS) {".jpg", ".jpeg", ".png", ".bmp", ".gif", ".tiff"}.Any(Function(Ext) SS.EndsWith(Ext))))
-        If SSList.Count = 0 Then
-            MessageBox.Show("You have no screenshots for this game.", "No Screenshots", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Else
-            frmScreenshot.Show()
-        End If
+        If FlashInfo IsNot Nothing Then GlobalInfo.ViewScreenshots(FlashInfo.Name)
     End Sub
 
     Private Sub ViewNotesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewNotesToolStripMenuItem.Click
         Dim FlashInfo As Flash = SelectedFlash()
-        If FlashInfo Is Nothing Then Exit Sub
-        If frmNotes.Visible Then
-            frmNotes.BringToFront()
-            Exit Sub
-        End If
-        frmNotes.TextBox1.Text = If(FlashInfo.Notes = "", "You have no notes for this game! Type some here.", FlashInfo.Notes)
-        frmNotes.Text = FlashInfo.Name & " Notes"
-        frmNotes.Show()
+        If FlashInfo IsNot Nothing Then GlobalInfo.ViewNotes(FlashInfo)
     End Sub
 
     Private Sub ManuallyToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ManuallyToolStripMenuItem.Click
