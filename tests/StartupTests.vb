@@ -91,6 +91,7 @@ Public Class StartupTests
         End Try
 
         Assert.True(Game.Visible)
+        Assert.False(Main.Visible)
         Assert.Equal("Dropped", Game.Text)
         Assert.Equal(Swf, Game.Flash.Movie)
         Assert.True(Game.AddToFGSToolStripMenuItem.Available)

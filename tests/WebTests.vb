@@ -56,6 +56,7 @@ Public Class WebTests
             Progress.Show()
             Main.bwAdd.RunWorkerAsync("http://games.example/Rocket.swf")
             WaitFor(Main.bwAdd)
+            Assert.Empty(Application.OpenForms.OfType(Of frmDownload))
             Assert.Equal(20000, Progress.pbProgress.Maximum)
             Assert.Equal(20000, Progress.pbProgress.Value)
             Assert.Equal(20000, New FileInfo(GlobalInfo.fData & "Rocket/Rocket.swf").Length)
@@ -65,12 +66,16 @@ Public Class WebTests
 
             ' An installed name is not fetched again, even when the server's file changed.
             File.WriteAllText(Served & "Rocket.swf", "changed")
+            My.MyProject.Forms.frmDownload.Show()
             Main.bwAdd.RunWorkerAsync("http://games.example/Rocket.swf")
             WaitFor(Main.bwAdd)
+            Assert.Empty(Application.OpenForms.OfType(Of frmDownload))
             Assert.Equal(20000, New FileInfo(GlobalInfo.fData & "Rocket/Rocket.swf").Length)
 
+            My.MyProject.Forms.frmDownload.Show()
             Main.bwAdd.RunWorkerAsync("http://games.example/Missing.swf")
             WaitFor(Main.bwAdd)
+            Assert.Empty(Application.OpenForms.OfType(Of frmDownload))
             Assert.False(Directory.Exists(GlobalInfo.fData & "Missing"))
             Assert.StartsWith("bwAdd_DoWork | ", File.ReadAllText(ErrorLog))
         Finally

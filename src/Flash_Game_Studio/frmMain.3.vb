@@ -113,7 +113,6 @@ Partial Public Class frmMain
         ' Must run before SetupStore: it sets the web tab by index 3, and the store tab appended
         ' later must not shift it.
         SetMiscSettings()
-        CheckCommandLine()
         SetupStore()
         DisplayTip()
         loadAd = True
@@ -322,6 +321,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' Here, not in Load: the form's showing after Load undoes the Hide of a played game.
+        CheckCommandLine()
         ' With the splash off, the ad opens here, once, instead of after the splash.
         If loadAd AndAlso showAd Then
             showAd = False
@@ -598,7 +599,7 @@ Partial Public Class frmMain
     Private Sub bwAdd_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bwAdd.DoWork
         Dim Name As String = Path.GetFileNameWithoutExtension(New Uri(CStr(e.Argument)).LocalPath)
         If Directory.Exists(GlobalInfo.fData & Name) Then
-            Invoke(New MethodInvoker(AddressOf frmDownload.Close))
+            Invoke(New MethodInvoker(Sub() frmDownload.Close()))
             Exit Sub
         End If
         Dim Download As String = Path.GetTempFileName()
@@ -621,12 +622,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub WC_FileDownloadComplete() Handles WC.FileDownloadComplete
-        Invoke(New MethodInvoker(AddressOf frmDownload.Close))
+        Invoke(New MethodInvoker(Sub() frmDownload.Close()))
     End Sub
 
     Private Sub WC_FileDownloadFailed(ByVal ex As Exception) Handles WC.FileDownloadFailed
         Write_Error("bwAdd_DoWork", ex.Message, My.Computer.Clock.LocalTime.ToString)
-        Invoke(New MethodInvoker(AddressOf frmDownload.Close))
+        Invoke(New MethodInvoker(Sub() frmDownload.Close()))
     End Sub
 
     Private Sub StreamToFGS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StreamToFGS.Click
