@@ -11,6 +11,20 @@ Public Class GameTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Whether a window with the title is mapped on the X display, once the window manager has
+    ''' had time to act.
+    ''' </summary>
+    Private Function OnScreen(ByVal Title As String) As Boolean
+        Application.DoEvents()
+        Threading.Thread.Sleep(500)
+        Application.DoEvents()
+        Dim Search As New ProcessStartInfo("xdotool", "search --onlyvisible --name ""^" & Title & "$""") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using Xdotool As Process = Process.Start(Search)
+            Return Xdotool.StandardOutput.ReadToEnd().Trim() <> ""
+        End Using
+    End Function
+
     Private Sub Press(ByVal Key As Keys)
         Raise(Game, "OnKeyDown", New KeyEventArgs(Key))
     End Sub
@@ -30,14 +44,14 @@ Public Class GameTests
     <Fact>
     Public Sub ShiftPHidesAndShowsTheGame()
         PlayPong()
-        HoldKeys("shift+p", Sub()
-                                Tick(Game.tPanic)
-                                Assert.False(Game.Visible)
-                                Tick(Game.tPanic)
-                                Assert.True(Game.Visible)
-                            End Sub)
+        ' Ticked by hand only, so that the keys are read once each time.
+        Game.tPanic.Stop()
+        HoldKeys("shift+p", Sub() Tick(Game.tPanic))
+        Assert.False(OnScreen("Pong"))
+        HoldKeys("shift+p", Sub() Tick(Game.tPanic))
+        Assert.True(OnScreen("Pong"))
         Tick(Game.tPanic)
-        Assert.True(Game.Visible)
+        Assert.True(OnScreen("Pong"))
     End Sub
 
     <Fact>

@@ -164,6 +164,32 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
+    Public Sub ManualAddDownloadsGamesGivenByUrl()
+        StartWithLibrary()
+        Dim Served As String = Repo & "/stubs/web/games.example/"
+        Directory.CreateDirectory(Served)
+        Try
+            For Each Name In {"Theta", "Iota"}
+                File.WriteAllBytes(Served & Name & ".swf", Enumerable.Repeat(CByte(Name.Length), 30000).ToArray())
+                File.Copy(GlobalInfo.fData & "Pong/Pong.png", Served & Name & ".png")
+                Dim Manual = My.MyProject.Forms.frmManual
+                Manual.tbName.Text = Name
+                Manual.tbSWF.Text = "http://games.example/" & Name & ".swf"
+                Manual.tbImage.Text = "http://games.example/" & Name & ".png"
+                Manual.btnAdd_Click(Manual.btnAdd, EventArgs.Empty)
+                Dim Folder As String = GlobalInfo.fData & Name & "/" & Name
+                Assert.Equal(File.ReadAllBytes(Served & Name & ".swf"), File.ReadAllBytes(Folder & ".swf"))
+                Assert.Equal(File.ReadAllBytes(Served & Name & ".png"), File.ReadAllBytes(Folder & ".png"))
+                Assert.Equal(Folder & ".swf", IniValue(Folder & ".ini", "SWF"))
+                Assert.Equal("No", Column(Name))
+            Next
+            Assert.Equal("You have a total of 5 games installed.", Main.lbTotalGames.Text)
+        Finally
+            Directory.Delete(Served, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub IniFilesAddEachGameNotYetInstalled()
         StartWithLibrary()
         Dim Source As String = Root & "/Source/"

@@ -33,16 +33,22 @@ Public Class TrayTests
         AddGame("Tetris")
         AddGame("Snake")
         StartMain()
+        ' Chosen twice while the window is open, Options lists each game once.
+        Main.OptionsToolStripMenuItem1.PerformClick()
         Main.OptionsToolStripMenuItem1.PerformClick()
         Dim Options = My.MyProject.Forms.frmOptions
+        Assert.Equal(3, Options.cmbAdd.Items.Count)
         Options.gbContext.Enabled = True
-        For Each Name In {"Pong", "Tetris", "Snake"}
+        For Each Name In {"Pong", "Tetris", "Snake", "Tetris"}
             Options.cmbAdd.SelectedItem = Name
             Options.btnAdd.PerformClick()
+            If Name = "Tetris" Then
+                Options.cmbRemove.SelectedItem = "Tetris"
+                Options.btnRemove.PerformClick()
+            End If
         Next
-        Options.cmbRemove.SelectedItem = "Tetris"
-        Options.btnRemove.PerformClick()
         Assert.Equal({"CC1|Pong", "CC3|Snake"}, File.ReadAllLines(GlobalInfo.fSettings).Where(Function(l) l.StartsWith("CC")))
+        Assert.False(File.Exists(ErrorLog))
 
         ' After a restart the keys, gaps and all, are tray items again and numbering goes on.
         Restart()
@@ -66,6 +72,7 @@ Public Class TrayTests
     <Fact>
     Public Sub OptionsShowEachSavedChoiceWhenReopened()
         TestApp.Reset()
+        AddGame("Pong")
         StartMain()
         Main.OptionsToolStripMenuItem1.PerformClick()
         Dim Options = My.MyProject.Forms.frmOptions
@@ -73,8 +80,13 @@ Public Class TrayTests
         Options.cbUpdate.Checked = True
         Options.cbDisplayTips.Checked = False
         Options.cmbFormat.SelectedItem = "GIF"
+        ' Favouriting opens the game's .ini while Options is open.
+        Main.TabControl1.SelectedTab = Main.tpGames
+        Main.lvFlash.Items(0).Selected = True
+        Main.FavoriteToolStripMenuItem.PerformClick()
         Options.btnSave.PerformClick()
         Assert.Equal("True", IniValue(GlobalInfo.fSettings, "UpdateCheck"))
+        Assert.Null(IniValue(GlobalInfo.fData & "Pong/Pong.ini", "UpdateCheck"))
 
         Main.OptionsToolStripMenuItem1.PerformClick()
         Options = My.MyProject.Forms.frmOptions

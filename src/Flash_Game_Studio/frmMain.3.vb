@@ -496,7 +496,9 @@ Partial Public Class frmMain
 
     Private Sub OptionsToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionsToolStripMenuItem1.Click
         frmOptions.Show()
-        ' After frmOptions_Load, which clears both lists.
+        ' Load, which clears both lists, runs only when the window is first shown.
+        frmOptions.cmbAdd.Items.Clear()
+        frmOptions.cmbRemove.Items.Clear()
         For Each FlashInfo As Flash In GlobalInfo.FlashList
             If cmsTray.Items.Cast(Of ToolStripItem).Any(Function(Item) Item.Text = FlashInfo.Name) Then
                 frmOptions.cmbRemove.Items.Add(FlashInfo.Name)

@@ -23,7 +23,7 @@ Public Class frmManual
         ' path and copying it, overwriting an existing file.
         Try
             Dim WebRequest As WebRequest = WebRequest.Create(tbSWF.Text)
-            WebRequest.GetResponse()
+            WebRequest.GetResponse().Close()
             ' fData is joined with no separator, so a name "Pong" gives fData & "Pong/Pong.swf".
             wClient.DownloadFile(tbSWF.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf")
             FlashInfo.SWF = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf"
@@ -43,7 +43,7 @@ Public Class frmManual
 
             Try
                 Dim WebRequest As WebRequest = WebRequest.Create(tbImage.Text)
-                WebRequest.GetResponse()
+                WebRequest.GetResponse().Close()
                 wClient.DownloadFile(tbImage.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png")
                 FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
             Catch ex As Exception

@@ -51,6 +51,8 @@ Public Class frmOptions
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        ' Named here: the window is modeless, and a game's .ini may have been opened since Load.
+        SettingsLib.Settings.Initialize(GlobalInfo.fSettings)
         SettingsLib.Settings.Edit("UpdateCheck", cbUpdate.Checked.ToString)
         SettingsLib.Settings.Edit("DisplayTips", cbDisplayTips.Checked.ToString)
         SettingsLib.Settings.Edit("DisplaySplash", cbSplash.Checked.ToString)
@@ -154,7 +156,7 @@ Public Class frmOptions
                         'Remove the item from the CMS
                         frmMain.cmsTray.Items.Remove(DirectCast(Item, System.Windows.Forms.ToolStripItem))
                         'Add the item to the add combobox
-                        cmbAdd.Items.Add(Item)
+                        cmbAdd.Items.Add(Item.Text)
                         'Remove the item from the remove combobox
                         cmbRemove.Items.Remove(Item.Text)
                         If cmbRemove.Items.Count > 0 Then
