@@ -105,13 +105,13 @@ Public Class StartupTests
         Dim Notes = My.MyProject.Forms.frmNotes
         Notes.Text = "Pong Notes"
         Notes.Show()
-        Notes.TextBox1.Text = "Code: IDDQD" & Environment.NewLine & "Level 3 skip"
+        Notes.TextBox1.Text = "Code: IDDQD" & Environment.NewLine & "Level 3 | skip"
         Notes.Close()
-        Assert.Equal("Code: IDDQD" & Environment.NewLine & "Level 3 skip", GlobalInfo.FlashList(0).Notes)
+        Assert.Equal("Code: IDDQD" & Environment.NewLine & "Level 3 | skip", GlobalInfo.FlashList(0).Notes)
 
         Restart()
         StartMain()
-        Assert.Equal("Code: IDDQD" & Environment.NewLine & "Level 3 skip", GlobalInfo.FlashList(0).Notes)
+        Assert.Equal("Code: IDDQD" & Environment.NewLine & "Level 3 | skip", GlobalInfo.FlashList(0).Notes)
     End Sub
 End Class
 
@@ -150,5 +150,12 @@ Public Class GapTests
         Assert.Null(IniValue(GlobalInfo.fSettings, "CC1"))
         Assert.Equal("Tetris", IniValue(GlobalInfo.fSettings, "CC2"))
         Assert.DoesNotContain("Pong", Main.cmsTray.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+    End Sub
+
+    <Fact>
+    Public Sub RijndaelKeepsAccentsAndRefusesAnotherKey()
+        Dim Stored As String = New SettingsLib.cEncryption(Nothing, Nothing, Nothing, Nothing, "one").Encrypt("Café", SettingsLib.cEncryption.Type.Rijndael)
+        Assert.Equal("Café", New SettingsLib.cEncryption(Nothing, Nothing, Nothing, Nothing, "one").Decrypt(Stored, SettingsLib.cEncryption.Type.Rijndael))
+        Assert.ThrowsAny(Of Exception)(Function() New SettingsLib.cEncryption(Nothing, Nothing, Nothing, Nothing, "two").Decrypt(Stored, SettingsLib.cEncryption.Type.Rijndael))
     End Sub
 End Class

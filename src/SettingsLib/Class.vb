@@ -67,7 +67,7 @@ Public Class cEncryption
 
                 RijndaelText = StripNullCharacters(RijndaelText)
 
-                RijndaelbytesBuff = System.Text.Encoding.ASCII.GetBytes(RijndaelText.ToCharArray)
+                RijndaelbytesBuff = utf8.GetBytes(RijndaelText.ToCharArray)
                 RijndaelMemStream = New MemoryStream
                 Dim Rijndaelbuflen As Integer = Rijndael_key.Length
 
@@ -90,7 +90,7 @@ Public Class cEncryption
                     RijndaelMemStream.Close()
                     RijndaelCrStream.Close()
                 Catch ex As System.Exception
-                    Throw New System.Exception(ex.Message, ex.InnerException)
+                    Throw New System.Exception(ex.Message, ex)
                 End Try
                 Return Convert.ToBase64String(RijndaelEncrypted)
             Case Else
@@ -139,12 +139,13 @@ Public Class cEncryption
                 Try
                     RijndaelCrStream = New CryptoStream(RijndaelMemStream, Rijndael.CreateDecryptor(RijndaelKey, RijndaelIV), CryptoStreamMode.Read)
                     RijndaelCrStream.Read(RijndaelDecrypted, 0, RijndaelDecrypted.Length)
-                    RijndaelCrStream.FlushFinalBlock()
+                    If Not RijndaelCrStream.HasFlushedFinalBlock Then RijndaelCrStream.FlushFinalBlock()
                     RijndaelMemStream.Close()
                     RijndaelCrStream.Close()
-                Catch
+                Catch ex As System.Exception
+                    Throw New System.Exception(ex.Message, ex)
                 End Try
-                Return StripNullCharacters(System.Text.Encoding.ASCII.GetString(RijndaelDecrypted))
+                Return StripNullCharacters(utf8.GetString(RijndaelDecrypted))
             Case Else
                 Return Nothing
         End Select
@@ -175,7 +176,7 @@ Public Class cEncryption
         strStringWithOutNulls = vstrStringWithNulls
 
         Do While intPosition > 0
-            intPosition = InStr(intPosition, vstrStringWithNulls, vbNullChar)
+            intPosition = InStr(intPosition, strStringWithOutNulls, vbNullChar)
 
             If intPosition > 0 Then
                 strStringWithOutNulls = Left$(strStringWithOutNulls, intPosition - 1) & _

@@ -75,7 +75,7 @@ Namespace SettingsLib
 
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -95,7 +95,7 @@ Namespace SettingsLib
 
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -111,7 +111,7 @@ Namespace SettingsLib
 
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -148,7 +148,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -185,7 +185,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -239,7 +239,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -293,7 +293,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -329,7 +329,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -365,7 +365,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -403,7 +403,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -436,7 +436,7 @@ Namespace SettingsLib
                 End Using
                 Return False
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -469,7 +469,7 @@ Namespace SettingsLib
                 End Using
                 Return False
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -489,12 +489,12 @@ Namespace SettingsLib
 
                 For Each Line As String In Lines
                     If (Line.Split(Convert.ToChar("|"))(0) = SettingName) Then
-                        Return Line.Split(Convert.ToChar("|"))(1)
+                        Return Line.Substring(Line.IndexOf(Convert.ToChar("|")) + 1)
                     End If
                 Next
                 Return False
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -514,12 +514,12 @@ Namespace SettingsLib
 
                 For Each Line As String In Lines
                     If (Line.Split(Convert.ToChar("|"))(0) = Setting.Name) Then
-                        Return Line.Split(Convert.ToChar("|"))(1)
+                        Return Line.Substring(Line.IndexOf(Convert.ToChar("|")) + 1)
                     End If
                 Next
                 Return False
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -541,14 +541,14 @@ Namespace SettingsLib
                 For Each Setting As SettingObject In SettingList
                     For Each Line As String In Lines
                         If (Line.Split(Convert.ToChar("|"))(0) = Setting.Name) Then
-                            Dim NewSetting As String = Line.Split(Convert.ToChar("|"))(1)
+                            Dim NewSetting As String = Line.Substring(Line.IndexOf(Convert.ToChar("|")) + 1)
                             Setting.Value = NewSetting
                         End If
                     Next
                 Next
                 Return False
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -560,7 +560,7 @@ Namespace SettingsLib
                 Using FStream As New StreamReader(SaveLoc)
                     While (Not (FStream.Peek = -1))
                         Dim Line As String = FStream.ReadLine
-                        Dim NewSetting As New SettingObject(Line.Split(Convert.ToChar("|"))(0), Line.Split(Convert.ToChar("|"))(1))
+                        Dim NewSetting As New SettingObject(Line.Split(Convert.ToChar("|"))(0), Line.Substring(Line.IndexOf(Convert.ToChar("|")) + 1))
                         FullList.Add(NewSetting)
                     End While
                     FStream.Close()
@@ -568,7 +568,7 @@ Namespace SettingsLib
 
                 Return FullList
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -617,7 +617,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -666,7 +666,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -698,7 +698,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -730,7 +730,7 @@ Namespace SettingsLib
                 End Using
                 Return True
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -782,7 +782,7 @@ Namespace SettingsLib
                 Next
                 Return False
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -834,7 +834,7 @@ Namespace SettingsLib
                 Next
                 Return False
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
@@ -848,7 +848,7 @@ Namespace SettingsLib
                     Return True
                 End If
             Catch ex As Exception
-                Throw New Exception(ex.Message, ex.InnerException)
+                Throw New Exception(ex.Message, ex)
             End Try
         End Function
 
