@@ -145,6 +145,14 @@ Public Class GameTests
         Assert.Contains("No Screenshots|You have no screenshots for this game.", Dialogs)
 
         Dim Folder As String = GlobalInfo.fData & "Pong/Screenshots/"
+        ' A screenshot that cannot be read leaves nothing to save, so no file is asked for.
+        File.WriteAllText(Folder & "1.png", "")
+        Game.ViewToolStripMenuItem.PerformClick()
+        Raise(My.MyProject.Forms.frmScreenshot.pbSave, "OnClick", EventArgs.Empty)
+        Raise(My.MyProject.Forms.frmScreenshot, "OnKeyDown", New KeyEventArgs(Keys.Down))
+        Assert.DoesNotContain("Save Screenshot", Dialogs)
+        My.MyProject.Forms.frmScreenshot.Close()
+
         For i = 1 To 3
             Using Img As New Bitmap(100 + i * 50, 100)
                 Img.Save(Folder & i & ".png", Imaging.ImageFormat.Png)

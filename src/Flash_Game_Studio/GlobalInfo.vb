@@ -104,15 +104,15 @@ Module GlobalInfo
             Settings.Initialize(GlobalInfo.fData & Flash.Name & "/" & Flash.Name & ".ini")
             Settings.Edit("Favorited", Flash.Favorited.ToString)
             Settings.Edit("FavIndex", Flash.FavoriteIndex)
-            Dim iImage As New FileStream(Flash.Image, FileMode.Open)
-            Dim fav As PictureBox
-            fav = DirectCast(frmMain.TabControl1.TabPages("tpFav").Controls("pbFav" & Flash.FavoriteIndex), PictureBox)
-            fav.Image = Image.FromStream(iImage)
-            fav.Tag = Flash.Name
-            Dim lab As Label
-            lab = DirectCast(frmMain.TabControl1.TabPages("tpFav").Controls("lbFav" & Flash.FavoriteIndex), Label)
-            lab.Text = Flash.Name
-            iImage.Close()
+            Using iImage As New FileStream(Flash.Image, FileMode.Open)
+                Dim fav As PictureBox
+                fav = DirectCast(frmMain.TabControl1.TabPages("tpFav").Controls("pbFav" & Flash.FavoriteIndex), PictureBox)
+                fav.Image = New Bitmap(Image.FromStream(iImage))
+                fav.Tag = Flash.Name
+                Dim lab As Label
+                lab = DirectCast(frmMain.TabControl1.TabPages("tpFav").Controls("lbFav" & Flash.FavoriteIndex), Label)
+                lab.Text = Flash.Name
+            End Using
         Catch ex As Exception
             ' Any failure, such as a missing image file, is logged instead of raised.
             Write_Error("Favorite", ex.Message, My.Computer.Clock.LocalTime.ToString)
@@ -137,7 +137,7 @@ Module GlobalInfo
 
     Sub Write_Error(ByVal Location As String, ByVal Message As String, ByVal Time As String)
         If Not File.Exists(Application.StartupPath & "/Error_Log.txt") Then File.Create(Application.StartupPath & "/Error_Log.txt").Close()
-        Using sw As New StreamWriter(Application.StartupPath & "/Error_Log.txt")
+        Using sw As New StreamWriter(Application.StartupPath & "/Error_Log.txt", True)
             sw.WriteLine(Location & " | " & Message & " | " & Time)
             sw.Flush()
             sw.Close()

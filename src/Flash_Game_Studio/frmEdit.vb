@@ -14,9 +14,10 @@ Public Class frmEdit
             If f.Name = EditFlash Then
 
                 ' FileMode.Open never creates the file, so f.Image must exist.
-                Dim strm As New System.IO.FileStream(f.Image, IO.FileMode.Open)
-                pbImage.Image = Bitmap.FromStream(strm)
-                strm.Close()
+                ' The preview is a copy, so it does not need the stream after it is closed.
+                Using strm As New System.IO.FileStream(f.Image, IO.FileMode.Open)
+                    pbImage.Image = New Bitmap(Bitmap.FromStream(strm))
+                End Using
 
                 ' Values outside 150 to 2000 throw here. The player size is also set below because
                 ' ValueChanged does not fire when the value is already 150.
@@ -66,93 +67,94 @@ Public Class frmEdit
                     End If
 
                     If f.Favorited = True Then
-                        Dim strm As New System.IO.FileStream(f.Image, IO.FileMode.Open)
+                        Using strm As New System.IO.FileStream(f.Image, IO.FileMode.Open)
 
-                        ' Only indexes 1 to 18 have a tile; any other value updates no tile, but
-                        ' the thumbnail is still added below.
-                        Select Case f.FavoriteIndex
-                            Case 1
-                                frmMain.pbFav1.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav1.Tag = f.Name
-                                frmMain.lbFav1.Text = f.Name
-                            Case 2
-                                frmMain.pbFav2.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav2.Tag = f.Name
-                                frmMain.lbFav2.Text = f.Name
-                            Case 3
-                                frmMain.pbFav3.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav3.Tag = f.Name
-                                frmMain.lbFav3.Text = f.Name
-                            Case 4
-                                frmMain.pbFav4.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav4.Tag = f.Name
-                                frmMain.lbFav4.Text = f.Name
-                            Case 5
-                                frmMain.pbFav5.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav5.Tag = f.Name
-                                frmMain.lbFav5.Text = f.Name
-                            Case 6
-                                frmMain.pbFav6.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav6.Tag = f.Name
-                                frmMain.lbFav6.Text = f.Name
-                            Case 7
-                                frmMain.pbFav7.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav7.Tag = f.Name
-                                frmMain.lbFav7.Text = f.Name
-                            Case 8
-                                frmMain.pbFav8.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav8.Tag = f.Name
-                                frmMain.lbFav8.Text = f.Name
-                            Case 9
-                                frmMain.pbFav9.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav9.Tag = f.Name
-                                frmMain.lbFav9.Text = f.Name
-                            Case 10
-                                frmMain.pbFav10.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav10.Tag = f.Name
-                                frmMain.lbFav10.Text = f.Name
-                            Case 11
-                                frmMain.pbFav11.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav11.Tag = f.Name
-                                frmMain.lbFav11.Text = f.Name
-                            Case 12
-                                frmMain.pbFav12.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav12.Tag = f.Name
-                                frmMain.lbFav12.Text = f.Name
-                            Case 13
-                                frmMain.pbFav13.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav13.Tag = f.Name
-                                frmMain.lbFav13.Text = f.Name
-                            Case 14
-                                frmMain.pbFav14.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav14.Tag = f.Name
-                                frmMain.lbFav14.Text = f.Name
-                            Case 15
-                                frmMain.pbFav15.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav15.Tag = f.Name
-                                frmMain.lbFav15.Text = f.Name
-                            Case 16
-                                frmMain.pbFav16.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav16.Tag = f.Name
-                                frmMain.lbFav16.Text = f.Name
-                            Case 17
-                                frmMain.pbFav17.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav17.Tag = f.Name
-                                frmMain.lbFav17.Text = f.Name
-                            Case 18
-                                frmMain.pbFav18.Image = Bitmap.FromStream(strm)
-                                frmMain.pbFav18.Tag = f.Name
-                                frmMain.lbFav18.Text = f.Name
-                        End Select
+                            ' Only indexes 1 to 18 have a tile; any other value updates no tile, but
+                            ' the thumbnail is still added below.
+                            Select Case f.FavoriteIndex
+                                Case 1
+                                    frmMain.pbFav1.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav1.Tag = f.Name
+                                    frmMain.lbFav1.Text = f.Name
+                                Case 2
+                                    frmMain.pbFav2.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav2.Tag = f.Name
+                                    frmMain.lbFav2.Text = f.Name
+                                Case 3
+                                    frmMain.pbFav3.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav3.Tag = f.Name
+                                    frmMain.lbFav3.Text = f.Name
+                                Case 4
+                                    frmMain.pbFav4.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav4.Tag = f.Name
+                                    frmMain.lbFav4.Text = f.Name
+                                Case 5
+                                    frmMain.pbFav5.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav5.Tag = f.Name
+                                    frmMain.lbFav5.Text = f.Name
+                                Case 6
+                                    frmMain.pbFav6.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav6.Tag = f.Name
+                                    frmMain.lbFav6.Text = f.Name
+                                Case 7
+                                    frmMain.pbFav7.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav7.Tag = f.Name
+                                    frmMain.lbFav7.Text = f.Name
+                                Case 8
+                                    frmMain.pbFav8.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav8.Tag = f.Name
+                                    frmMain.lbFav8.Text = f.Name
+                                Case 9
+                                    frmMain.pbFav9.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav9.Tag = f.Name
+                                    frmMain.lbFav9.Text = f.Name
+                                Case 10
+                                    frmMain.pbFav10.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav10.Tag = f.Name
+                                    frmMain.lbFav10.Text = f.Name
+                                Case 11
+                                    frmMain.pbFav11.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav11.Tag = f.Name
+                                    frmMain.lbFav11.Text = f.Name
+                                Case 12
+                                    frmMain.pbFav12.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav12.Tag = f.Name
+                                    frmMain.lbFav12.Text = f.Name
+                                Case 13
+                                    frmMain.pbFav13.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav13.Tag = f.Name
+                                    frmMain.lbFav13.Text = f.Name
+                                Case 14
+                                    frmMain.pbFav14.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav14.Tag = f.Name
+                                    frmMain.lbFav14.Text = f.Name
+                                Case 15
+                                    frmMain.pbFav15.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav15.Tag = f.Name
+                                    frmMain.lbFav15.Text = f.Name
+                                Case 16
+                                    frmMain.pbFav16.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav16.Tag = f.Name
+                                    frmMain.lbFav16.Text = f.Name
+                                Case 17
+                                    frmMain.pbFav17.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav17.Tag = f.Name
+                                    frmMain.lbFav17.Text = f.Name
+                                Case 18
+                                    frmMain.pbFav18.Image = New Bitmap(Bitmap.FromStream(strm))
+                                    frmMain.pbFav18.Tag = f.Name
+                                    frmMain.lbFav18.Text = f.Name
+                            End Select
 
-                        ' A new thumbnail is appended on every save of a favourite; older entries
-                        ' for this game stay in ThumbList.
-                        ThumbList.Images.Add(Bitmap.FromStream(strm))
-                        ' The entry now points at the image just added. For example, a list
-                        ' holding 5 images gets the new one at index 4.
-                        f.ImageIndex = ThumbList.Images.Count - 1
+                            ' A new thumbnail is appended on every save of a favourite; older entries
+                            ' for this game stay in ThumbList.
+                            strm.Position = 0
+                            ThumbList.Images.Add(Bitmap.FromStream(strm))
+                            ' The entry now points at the image just added. For example, a list
+                            ' holding 5 images gets the new one at index 4.
+                            f.ImageIndex = ThumbList.Images.Count - 1
 
-                        strm.Close()
+                        End Using
                     End If
                     ' Only the first entry with this name is saved.
                     Exit For

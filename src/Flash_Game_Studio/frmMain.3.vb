@@ -275,7 +275,7 @@ Partial Public Class frmMain
             If FlashInfo.Favorited Then
                 Dim fav As PictureBox = DirectCast(tpFav.Controls("pbFav" & FlashInfo.FavoriteIndex), PictureBox)
                 Using iImage As New FileStream(FlashInfo.Image, FileMode.Open, FileAccess.Read)
-                    fav.Image = Image.FromStream(iImage)
+                    fav.Image = New Bitmap(Image.FromStream(iImage))
                 End Using
                 fav.Tag = FlashInfo.Name
                 tpFav.Controls("lbFav" & FlashInfo.FavoriteIndex).Text = FlashInfo.Name

@@ -31,6 +31,7 @@ Public Class frmScreenshot
                     pbImage.Size = bMap.Size
 
                     ' set the image and info label
+                    If pbImage.Image IsNot Nothing Then pbImage.Image.Dispose()
                     pbImage.Image = bMap
                     lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex + 1) & " of " & CStr(ImageCount)
 
@@ -40,6 +41,7 @@ Public Class frmScreenshot
 
                 End Try
             Case Keys.Left ' if the left arrow key is pressed, go backwards
+                Dim Shown As Integer = ImageIndex
                 Try
                     ' if the user is at the first screenshot, go to the last
                     If ImageIndex - 1 = 0 Then ImageIndex = ImageCount + 1
@@ -57,13 +59,15 @@ Public Class frmScreenshot
                     pbImage.Size = bMap.Size
 
                     ' set the image and info label
+                    If pbImage.Image IsNot Nothing Then pbImage.Image.Dispose()
                     pbImage.Image = bMap
                     lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex) & " of " & CStr(ImageCount)
                 Catch
-
+                    ' As going forward, a screenshot that fails to load leaves the index where it was.
+                    ImageIndex = Shown
                 End Try
             Case Keys.Down ' if the down arrow key is pressed, save the image, do not quit
-                If sfdSave.ShowDialog = DialogResult.OK Then
+                If pbImage.Image IsNot Nothing AndAlso sfdSave.ShowDialog = DialogResult.OK Then
                     ' The file keeps the loaded image's format whatever extension is typed.
                     pbImage.Image.Save(sfdSave.FileName)
                 End If
@@ -111,6 +115,7 @@ Public Class frmScreenshot
             Me.Width = bMap.Width
             Me.Height = bMap.Height + 90
             pbImage.Size = bMap.Size
+            If pbImage.Image IsNot Nothing Then pbImage.Image.Dispose()
             pbImage.Image = bMap
 
             ' display the info label
@@ -129,6 +134,7 @@ Public Class frmScreenshot
 
     Private Sub pbBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbBack.Click
         ' move the image index minus one (show last screenshot)
+        Dim Shown As Integer = ImageIndex
         Try
             ' if the user is at the first screenshot, go to the last
             If ImageIndex - 1 = 0 Then ImageIndex = ImageCount + 1
@@ -141,18 +147,19 @@ Public Class frmScreenshot
             Me.Width = bMap.Width
             Me.Height = bMap.Height + 90
             pbImage.Size = bMap.Size
+            If pbImage.Image IsNot Nothing Then pbImage.Image.Dispose()
             pbImage.Image = bMap
 
             ' display the info label
             lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex) & " of " & CStr(ImageCount)
         Catch ex As Exception ' the image failed to load, most likely has been deleted
-
+            ImageIndex = Shown
         End Try
     End Sub
 
     ' this sub will handle saving the screenshot, so the forms can remain separate
     Private Sub pbSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbSave.Click
-        If sfdSave.ShowDialog = DialogResult.OK Then
+        If pbImage.Image IsNot Nothing AndAlso sfdSave.ShowDialog = DialogResult.OK Then
             pbImage.Image.Save(sfdSave.FileName)
         End If
     End Sub
