@@ -120,6 +120,8 @@ Public Class GameTests
     <Fact>
     Public Sub CtrlSSavesScreenshotsInTheChosenFormat()
         PlayPong()
+        ' As under a debugger: a control touched from another thread throws.
+        Control.CheckForIllegalCrossThreadCalls = True
         Dim Formats As New Dictionary(Of String, Imaging.ImageFormat) From {{"PNG", Imaging.ImageFormat.Png}, {"BMP", Imaging.ImageFormat.Bmp}, {"JPEG", Imaging.ImageFormat.Jpeg}, {"GIF", Imaging.ImageFormat.Gif}}
         Dim Folder As String = GlobalInfo.fData & "Pong/Screenshots/"
         For Each Wanted In Formats
@@ -136,6 +138,8 @@ Public Class GameTests
                 Assert.Equal(Wanted.Value.Guid, Img.RawFormat.Guid)
             End Using
         Next
+        Control.CheckForIllegalCrossThreadCalls = False
+        Assert.False(File.Exists(ErrorLog))
     End Sub
 
     <Fact>

@@ -169,6 +169,15 @@ Public Class LibraryTests
         Dim Served As String = Repo & "/stubs/web/games.example/"
         Directory.CreateDirectory(Served)
         Try
+            ' Not served yet: the add fails, says so and leaves no folder, so the name can be added.
+            With My.MyProject.Forms.frmManual
+                .tbName.Text = "Theta"
+                .tbSWF.Text = "http://games.example/Theta.swf"
+                .btnAdd_Click(.btnAdd, EventArgs.Empty)
+            End With
+            Assert.StartsWith("Error|", Dialogs.Last)
+            Assert.False(Directory.Exists(GlobalInfo.fData & "Theta"))
+
             For Each Name In {"Theta", "Iota"}
                 File.WriteAllBytes(Served & Name & ".swf", Enumerable.Repeat(CByte(Name.Length), 30000).ToArray())
                 File.Copy(GlobalInfo.fData & "Pong/Pong.png", Served & Name & ".png")

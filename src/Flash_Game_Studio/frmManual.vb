@@ -19,58 +19,66 @@ Public Class frmManual
         Dim FlashInfo As New Custom.Flash
         FlashInfo.Name = tbName.Text
 
-        ' Any exception from the probe or the download falls back to treating the text as a local
-        ' path and copying it, overwriting an existing file.
+        ' A step that fails takes the new folder away again and says why, so the name can be tried
+        ' again.
         Try
-            Dim WebRequest As WebRequest = WebRequest.Create(tbSWF.Text)
-            WebRequest.GetResponse().Close()
-            ' fData is joined with no separator, so a name "Pong" gives fData & "Pong/Pong.swf".
-            wClient.DownloadFile(tbSWF.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf")
-            FlashInfo.SWF = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf"
-        Catch ex As Exception
-            File.Copy(tbSWF.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf", True)
-            FlashInfo.SWF = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf"
-        End Try
-
-        If tbImage.Text = "" Then
-
-            Generate_Image(FlashInfo)
-            ' Generate_Image saves to this same .png path, so both branches leave the picture at
-            ' one place.
-            FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
-
-        Else
-
+            ' Any exception from the probe or the download falls back to treating the text as a local
+            ' path and copying it, overwriting an existing file.
             Try
-                Dim WebRequest As WebRequest = WebRequest.Create(tbImage.Text)
+                Dim WebRequest As WebRequest = WebRequest.Create(tbSWF.Text)
                 WebRequest.GetResponse().Close()
-                wClient.DownloadFile(tbImage.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png")
-                FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
+                ' fData is joined with no separator, so a name "Pong" gives fData & "Pong/Pong.swf".
+                wClient.DownloadFile(tbSWF.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf")
+                FlashInfo.SWF = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf"
             Catch ex As Exception
-                File.Copy(tbImage.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png", True)
-                FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
+                File.Copy(tbSWF.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf", True)
+                FlashInfo.SWF = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".swf"
             End Try
 
-        End If
+            If tbImage.Text = "" Then
 
-        ' Both boxes allow 0 to 1000, with defaults 500 by 400.
-        FlashInfo.Width = nudWidth.Value
-        FlashInfo.Height = nudHeight.Value
+                Generate_Image(FlashInfo)
+                ' Generate_Image saves to this same .png path, so both branches leave the picture at
+                ' one place.
+                FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
 
-        Dim iniFile = GlobalInfo.fData & FlashInfo.Name & "/" & FlashInfo.Name & ".ini"
-        SettingsLib.Settings.Initialize(iniFile)
-        SettingsLib.Settings.Write("Name", FlashInfo.Name)
-        SettingsLib.Settings.Write("SWF", FlashInfo.SWF)
-        SettingsLib.Settings.Write("Image", FlashInfo.Image)
-        SettingsLib.Settings.Write("Width", FlashInfo.Width)
-        SettingsLib.Settings.Write("Height", FlashInfo.Height)
-        SettingsLib.Settings.Write("Favorited", FlashInfo.Favorited.ToString)
-        SettingsLib.Settings.Write("FavIndex", 0)
-        SettingsLib.Settings.Write("Notes", "")
+            Else
 
-        Using fsOriginal As New FileStream(FlashInfo.Image, FileMode.Open, FileAccess.Read)
-            GlobalInfo.ThumbList.Images.Add(Image.FromStream(fsOriginal))
-        End Using
+                Try
+                    Dim WebRequest As WebRequest = WebRequest.Create(tbImage.Text)
+                    WebRequest.GetResponse().Close()
+                    wClient.DownloadFile(tbImage.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png")
+                    FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
+                Catch ex As Exception
+                    File.Copy(tbImage.Text, GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png", True)
+                    FlashInfo.Image = GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png"
+                End Try
+
+            End If
+
+            ' Both boxes allow 0 to 1000, with defaults 500 by 400.
+            FlashInfo.Width = nudWidth.Value
+            FlashInfo.Height = nudHeight.Value
+
+            Dim iniFile = GlobalInfo.fData & FlashInfo.Name & "/" & FlashInfo.Name & ".ini"
+            SettingsLib.Settings.Initialize(iniFile)
+            SettingsLib.Settings.Write("Name", FlashInfo.Name)
+            SettingsLib.Settings.Write("SWF", FlashInfo.SWF)
+            SettingsLib.Settings.Write("Image", FlashInfo.Image)
+            SettingsLib.Settings.Write("Width", FlashInfo.Width)
+            SettingsLib.Settings.Write("Height", FlashInfo.Height)
+            SettingsLib.Settings.Write("Favorited", FlashInfo.Favorited.ToString)
+            SettingsLib.Settings.Write("FavIndex", 0)
+            SettingsLib.Settings.Write("Notes", "")
+
+            Using fsOriginal As New FileStream(FlashInfo.Image, FileMode.Open, FileAccess.Read)
+                GlobalInfo.ThumbList.Images.Add(Image.FromStream(fsOriginal))
+            End Using
+        Catch ex As Exception
+            Directory.Delete(GlobalInfo.fData & tbName.Text, True)
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
 
         Dim thumbItem As New ListViewItem
         thumbItem.Text = FlashInfo.Name
@@ -106,6 +114,7 @@ Public Class frmManual
 
         Dim namelen As Int16 = FlashInfo.Name.Length
 
+        g.Dispose()
         g = Graphics.FromImage(bmp)
         g.FillRectangle(Brushes.Black, New Rectangle(0, 0, bmp.Width, bmp.Height))
         ' Names over 12 characters go on two lines: the first 12, then the rest, so a 20-character
@@ -118,6 +127,10 @@ Public Class frmManual
         End If
         x.Image = bmp
         x.Image.Save(GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png")
+        g.Dispose()
+        f.Dispose()
+        x.Dispose()
+        bmp.Dispose()
 
     End Sub
 

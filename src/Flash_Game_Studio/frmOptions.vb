@@ -58,9 +58,9 @@ Public Class frmOptions
         SettingsLib.Settings.Edit("DisplaySplash", cbSplash.Checked.ToString)
         Select Case cbSplash.CheckState
             Case CheckState.Checked
-                My.Application.SplashScreen = Nothing
-            Case CheckState.Unchecked
                 My.Application.SplashScreen = frmSplash
+            Case CheckState.Unchecked
+                My.Application.SplashScreen = Nothing
         End Select
         SettingsLib.Settings.Edit("SendTray", cbSendTray.Checked.ToString)
         ' The tray timer is switched at once, so the choice takes effect without a restart.
