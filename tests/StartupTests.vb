@@ -115,7 +115,7 @@ Public Class StartupTests
     End Sub
 End Class
 
-Public Class GapTests
+Public Class SupportingClassTests
 
     <Fact>
     Public Sub DownloaderReportsProgressAndFailure()

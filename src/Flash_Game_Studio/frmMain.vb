@@ -6,35 +6,6 @@ Partial Public Class frmMain
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ErrorLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ManualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents UpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RenlalinSoftwareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TechSupportToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LoginBrowser As System.Windows.Forms.WebBrowser
-    Friend WithEvents StartupUpdateCheck As System.Windows.Forms.Timer
-    Friend WithEvents lbDirSize As System.Windows.Forms.Label
-    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BackupSavesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RestoreSavesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents bwBackupSaves As System.ComponentModel.BackgroundWorker
-    Friend WithEvents bwRestoreSaves As System.ComponentModel.BackgroundWorker
-    Friend WithEvents StreamToFGS As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tbFilter As System.Windows.Forms.TextBox
-    Friend WithEvents DorraNixToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents bwAdd As System.ComponentModel.BackgroundWorker
-    Friend WithEvents lvFlash As System.Windows.Forms.ListView
-    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents wbAd As System.Windows.Forms.WebBrowser
-    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
-
     ''' <summary>
     ''' The field initializer builds this before the constructor body runs, so it exists before
     ''' InitializeComponent. WithEvents lets its events be handled with Handles clauses.
