@@ -95,7 +95,7 @@ Public Class GameTests
 
         Tick(Game.tClock)
         Tick(Game.tClock)
-        Assert.Equal("00:02", Game.ClockToolStripMenuItem2.Text)
+        Assert.Equal("00:02", Game.ClockToolStripMenuItem.Text)
     End Sub
 
     <Fact>
@@ -145,13 +145,13 @@ Public Class GameTests
     <Fact>
     Public Sub ScreenshotsWindowWrapsAround()
         PlayPong()
-        Game.ViewToolStripMenuItem.PerformClick()
+        Game.ScreenshotsToolStripMenuItem.PerformClick()
         Assert.Contains("No Screenshots|You have no screenshots for this game.", Dialogs)
 
         Dim Folder As String = GlobalInfo.fData & "Pong/Screenshots/"
         ' A screenshot that cannot be read leaves nothing to save, so no file is asked for.
         File.WriteAllText(Folder & "1.png", "")
-        Game.ViewToolStripMenuItem.PerformClick()
+        Game.ScreenshotsToolStripMenuItem.PerformClick()
         Raise(My.MyProject.Forms.frmScreenshot.pbSave, "OnClick", EventArgs.Empty)
         Raise(My.MyProject.Forms.frmScreenshot, "OnKeyDown", New KeyEventArgs(Keys.Down))
         Assert.DoesNotContain("Save Screenshot", Dialogs)
@@ -162,7 +162,7 @@ Public Class GameTests
                 Img.Save(Folder & i & ".png", Imaging.ImageFormat.Png)
             End Using
         Next
-        Game.ViewToolStripMenuItem.PerformClick()
+        Game.ScreenshotsToolStripMenuItem.PerformClick()
         Dim Shots = My.MyProject.Forms.frmScreenshot
         Assert.Equal("Viewing Screenshot 1 of 3", Shots.lbInfo.Text)
         Dim Steps As New List(Of String)

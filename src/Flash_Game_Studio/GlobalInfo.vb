@@ -34,7 +34,7 @@ Module GlobalInfo
         frmGame.lbTaken.Visible = True
         frmGame.lbTaken.Visible = False
         frmGame.Flash.Play()
-        frmGame.ViewScreenshotsToolStripMenuItem.Visible = True
+        frmGame.ViewToolStripMenuItem.Visible = True
         frmGame.AddToFgsSeperator.Visible = False
         frmGame.AddToFGSToolStripMenuItem.Visible = False
         ' Centres the window on the primary screen using the size just set above.

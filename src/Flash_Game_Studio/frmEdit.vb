@@ -42,7 +42,7 @@ Public Class frmEdit
         cFLASH.Height = nudHeight.Value
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             For Each f As Custom.Flash In FlashList
                 If f.Name = EditFlash Then
@@ -188,7 +188,7 @@ Public Class frmEdit
     ''' <summary>
     ''' Nothing is written and picked files are not copied.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDiscard.Click
+    Private Sub btnDiscard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDiscard.Click
         Me.Close()
     End Sub
 End Class

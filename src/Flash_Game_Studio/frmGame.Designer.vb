@@ -40,14 +40,14 @@ Partial Class frmGame
         Me.LowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddToFgsSeperator = New System.Windows.Forms.ToolStripSeparator()
         Me.AddToFGSToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FullScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LockCursorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SetVariableToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ViewScreenshotsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ViewNotesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ViewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ClockToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ViewNotesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ScreenshotsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ClockToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.bwScreenshot = New System.ComponentModel.BackgroundWorker()
         Me.Flash = New AxShockwaveFlashObjects.AxShockwaveFlash()
         Me.lbTaken = New System.Windows.Forms.Label()
@@ -61,7 +61,7 @@ Partial Class frmGame
         '
         'msFlash
         '
-        Me.msFlash.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FlashToolStripMenuItem, Me.ToolStripMenuItem1, Me.ViewScreenshotsToolStripMenuItem, Me.ClockToolStripMenuItem2})
+        Me.msFlash.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FlashToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.ViewToolStripMenuItem, Me.ClockToolStripMenuItem})
         Me.msFlash.Location = New System.Drawing.Point(0, 0)
         Me.msFlash.Name = "msFlash"
         Me.msFlash.Size = New System.Drawing.Size(396, 24)
@@ -167,12 +167,12 @@ Partial Class frmGame
         Me.AddToFGSToolStripMenuItem.Text = "&Add to FGS"
         Me.AddToFGSToolStripMenuItem.Visible = False
         '
-        'ToolStripMenuItem1
+        'ToolsToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FullScreenToolStripMenuItem, Me.LockCursorToolStripMenuItem, Me.SetVariableToolStripMenuItem})
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(48, 20)
-        Me.ToolStripMenuItem1.Text = "&Tools"
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FullScreenToolStripMenuItem, Me.LockCursorToolStripMenuItem, Me.SetVariableToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
+        Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
+        Me.ToolsToolStripMenuItem.Text = "&Tools"
         '
         'FullScreenToolStripMenuItem
         '
@@ -196,12 +196,12 @@ Partial Class frmGame
         Me.SetVariableToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
         Me.SetVariableToolStripMenuItem.Text = "&Variable Control"
         '
-        'ViewScreenshotsToolStripMenuItem
+        'ViewToolStripMenuItem
         '
-        Me.ViewScreenshotsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewNotesToolStripMenuItem, Me.ViewToolStripMenuItem})
-        Me.ViewScreenshotsToolStripMenuItem.Name = "ViewScreenshotsToolStripMenuItem"
-        Me.ViewScreenshotsToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
-        Me.ViewScreenshotsToolStripMenuItem.Text = "&View"
+        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewNotesToolStripMenuItem, Me.ScreenshotsToolStripMenuItem})
+        Me.ViewToolStripMenuItem.Name = "ViewToolStripMenuItem"
+        Me.ViewToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.ViewToolStripMenuItem.Text = "&View"
         '
         'ViewNotesToolStripMenuItem
         '
@@ -211,19 +211,19 @@ Partial Class frmGame
         Me.ViewNotesToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
         Me.ViewNotesToolStripMenuItem.Text = "&Notes"
         '
-        'ViewToolStripMenuItem
+        'ScreenshotsToolStripMenuItem
         '
-        Me.ViewToolStripMenuItem.Name = "ViewToolStripMenuItem"
-        Me.ViewToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.ViewToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.ViewToolStripMenuItem.Text = "&Screenshots"
+        Me.ScreenshotsToolStripMenuItem.Name = "ScreenshotsToolStripMenuItem"
+        Me.ScreenshotsToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.ScreenshotsToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.ScreenshotsToolStripMenuItem.Text = "&Screenshots"
         '
-        'ClockToolStripMenuItem2
+        'ClockToolStripMenuItem
         '
-        Me.ClockToolStripMenuItem2.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
-        Me.ClockToolStripMenuItem2.Name = "ClockToolStripMenuItem2"
-        Me.ClockToolStripMenuItem2.Size = New System.Drawing.Size(46, 20)
-        Me.ClockToolStripMenuItem2.Text = "&00:00"
+        Me.ClockToolStripMenuItem.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.ClockToolStripMenuItem.Name = "ClockToolStripMenuItem"
+        Me.ClockToolStripMenuItem.Size = New System.Drawing.Size(46, 20)
+        Me.ClockToolStripMenuItem.Text = "&00:00"
         '
         'Flash
         '
@@ -297,11 +297,11 @@ Partial Class frmGame
     Friend WithEvents HighToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MediumToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetVariableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewScreenshotsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScreenshotsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents bwScreenshot As System.ComponentModel.BackgroundWorker
     Friend WithEvents Flash As AxShockwaveFlashObjects.AxShockwaveFlash
     Friend WithEvents lbTaken As System.Windows.Forms.Label
@@ -312,7 +312,7 @@ Partial Class frmGame
     Friend WithEvents tmrFreeze As System.Windows.Forms.Timer
     Friend WithEvents LockCursorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FullScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ClockToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClockToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tClock As System.Windows.Forms.Timer
 End Class
 End Namespace

@@ -66,7 +66,7 @@ Partial Public Class frmMain
                     GlobalInfo.Play(droppedFlash)
                     ' The game is not in the library yet, so screenshots are hidden and the
                     ' add-to-library entries are shown.
-                    My.Forms.frmGame.ViewScreenshotsToolStripMenuItem.Visible = False
+                    My.Forms.frmGame.ViewToolStripMenuItem.Visible = False
                     My.Forms.frmGame.AddToFGSToolStripMenuItem.Visible = True
                     My.Forms.frmGame.AddToFgsSeperator.Visible = True
                 End If

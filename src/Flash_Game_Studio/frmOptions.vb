@@ -50,7 +50,7 @@ Public Class frmOptions
         End Select
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' Named here: the window is modeless, and a game's .ini may have been opened since Load.
         SettingsLib.Settings.Initialize(GlobalInfo.fSettings)
         SettingsLib.Settings.Edit("UpdateCheck", cbUpdate.Checked.ToString)
@@ -99,7 +99,7 @@ Public Class frmOptions
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
             cmbAdd.Enabled = True
             'Load the settings file
