@@ -124,14 +124,12 @@ Module GlobalInfo
     ''' 0.
     ''' </summary>
     Function FirstAvailableIndex() As Integer
-        Dim bitFalse As Integer = 1
         For u = 1 To 18
             Dim pb As PictureBox
-            pb = DirectCast(frmMain.TabControl1.TabPages("tpFav").Controls("pbFav" & bitFalse.ToString), PictureBox)
+            pb = DirectCast(frmMain.TabControl1.TabPages("tpFav").Controls("pbFav" & u), PictureBox)
             If pb.Tag = "No Favorite" Then
                 Return u
             End If
-            bitFalse = bitFalse + 1
         Next
     End Function
 

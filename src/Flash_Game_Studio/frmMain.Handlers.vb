@@ -110,8 +110,6 @@ Partial Public Class frmMain
         'Here all we do is download the announcement.
         DownloadAnnouncement()
 
-        ' Must run before SetupStore: it sets the web tab by index 3, and the store tab appended
-        ' later must not shift it.
         SetMiscSettings()
         SetupStore()
         DisplayTip()
@@ -194,8 +192,7 @@ Partial Public Class frmMain
         Dim sTit As String = CStr(Read("Title"))
 
         If sTit <> "" Then Text = sTit.Trim & " - Powered by Flash Game Studio" Else Text = "Flash Game Studio"
-        ' Assumes at least four tab pages exist; the web tab is the fourth.
-        If wbTitle <> "" Then TabControl1.TabPages.Item(3).Text = wbTitle
+        If wbTitle <> "" Then tpBrowser.Text = wbTitle
         If wbHomepage <> "" Then
             ' A homepage on the game site host is not loaded, and the window title reverts to the
             ' default.

@@ -110,26 +110,21 @@ Public Class frmManual
         Dim bmp As Bitmap = New Bitmap(70, 70, PixelFormat.Format32bppArgb)
         Dim g As Graphics = Me.CreateGraphics
         Dim f As Font = New Font("Arial", 7, FontStyle.Regular)
-        Dim x As New PictureBox()
-
-        Dim namelen As Int16 = FlashInfo.Name.Length
 
         g.Dispose()
         g = Graphics.FromImage(bmp)
         g.FillRectangle(Brushes.Black, New Rectangle(0, 0, bmp.Width, bmp.Height))
         ' Names over 12 characters go on two lines: the first 12, then the rest, so a 20-character
         ' name draws 12 and 8.
-        If namelen > 12 Then
+        If FlashInfo.Name.Length > 12 Then
             g.DrawString(FlashInfo.Name.Remove(12, FlashInfo.Name.Length - 12), f, Brushes.Red, 5.0F, 25.0F)
             g.DrawString(FlashInfo.Name.Remove(0, 12), f, Brushes.Red, 10.0F, 38.0F)
         Else
             g.DrawString(FlashInfo.Name, f, Brushes.Red, 10.0F, 30.0F)
         End If
-        x.Image = bmp
-        x.Image.Save(GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png")
+        bmp.Save(GlobalInfo.fData & tbName.Text & "/" & tbName.Text & ".png")
         g.Dispose()
         f.Dispose()
-        x.Dispose()
         bmp.Dispose()
 
     End Sub

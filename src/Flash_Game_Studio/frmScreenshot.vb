@@ -33,7 +33,7 @@ Public Class frmScreenshot
                     ' set the image and info label
                     If pbImage.Image IsNot Nothing Then pbImage.Image.Dispose()
                     pbImage.Image = bMap
-                    lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex + 1) & " of " & CStr(ImageCount)
+                    lbInfo.Text = "Viewing Screenshot " & ImageIndex + 1 & " of " & ImageCount
 
                     ' increment the ImageIndex
                     ImageIndex = ImageIndex + 1
@@ -61,7 +61,7 @@ Public Class frmScreenshot
                     ' set the image and info label
                     If pbImage.Image IsNot Nothing Then pbImage.Image.Dispose()
                     pbImage.Image = bMap
-                    lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex) & " of " & CStr(ImageCount)
+                    lbInfo.Text = "Viewing Screenshot " & ImageIndex & " of " & ImageCount
                 Catch
                     ' As going forward, a screenshot that fails to load leaves the index where it was.
                     ImageIndex = Shown
@@ -120,9 +120,9 @@ Public Class frmScreenshot
 
             ' display the info label
             If ImageIndex + 1 = 0 Then
-                lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex + 2) & " of " & CStr(ImageCount)
+                lbInfo.Text = "Viewing Screenshot " & ImageIndex + 2 & " of " & ImageCount
             Else
-                lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex + 1) & " of " & CStr(ImageCount)
+                lbInfo.Text = "Viewing Screenshot " & ImageIndex + 1 & " of " & ImageCount
             End If
 
             ' increment the image index
@@ -151,7 +151,7 @@ Public Class frmScreenshot
             pbImage.Image = bMap
 
             ' display the info label
-            lbInfo.Text = "Viewing Screenshot " & CStr(ImageIndex) & " of " & CStr(ImageCount)
+            lbInfo.Text = "Viewing Screenshot " & ImageIndex & " of " & ImageCount
         Catch ex As Exception ' the image failed to load, most likely has been deleted
             ImageIndex = Shown
         End Try

@@ -135,9 +135,5 @@ Public Class frmVarControl
         Next
 
     End Sub
-
-    Private Sub frmVarControl_Load_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-    End Sub
 End Class
 End Namespace

@@ -51,8 +51,7 @@ Public Class cEncryption
                 Dim TripleDES_encrypted_bytes As Byte() = Me.Transform(TripleDESbytes, TripleDES_crypto_transform)
                 Return Convert.ToBase64String(TripleDES_encrypted_bytes)
             Case Type.DES
-                Dim DEStext As String = text
-                Dim DESbytes As Byte() = utf8.GetBytes(DEStext)
+                Dim DESbytes As Byte() = utf8.GetBytes(text)
                 Dim DES_crypto_transform As ICryptoTransform = DES.CreateEncryptor(Me.DES_key, Me.DES_iv)
                 Dim DES_encrypted_bytes As Byte() = Me.Transform(DESbytes, DES_crypto_transform)
                 Return Convert.ToBase64String(DES_encrypted_bytes)
@@ -74,7 +73,6 @@ Public Class cEncryption
                 If Rijndaelbuflen >= 32 Then
                     Rijndael_key = Strings.Left(Rijndael_key, 32)
                 Else 'pad password to 32 characters
-                    Rijndaelbuflen = Rijndael_key.Length
                     Dim Pad As Integer = 32 - Rijndaelbuflen
                     Dim strFill As String = StrDup(Pad, "X")
                     Rijndael_key = Rijndael_key & strFill
@@ -127,7 +125,6 @@ Public Class cEncryption
                 If Rijndaelbuflen >= 32 Then
                     Rijndael_key = Strings.Left(Rijndael_key, 32)
                 Else 'pad password to 32 characters
-                    Rijndaelbuflen = Rijndael_key.Length
                     Dim Pad As Integer = 32 - Rijndaelbuflen
                     Dim strFill As String = StrDup(Pad, "X")
                     Rijndael_key = Rijndael_key & strFill
@@ -161,7 +158,7 @@ Public Class cEncryption
         ' Read the memory stream and convert it back into byte array
         memStream.Position = 0
         Dim result(CType(memStream.Length - 1, System.Int32)) As Byte
-        memStream.Read(result, 0, CType(result.Length, System.Int32))
+        memStream.Read(result, 0, result.Length)
         ' close and release the streams
         memStream.Close()
         cryptStream.Close()
